@@ -114,7 +114,7 @@ Public Class clsDataLog
                 End Using
                 ' CRLF is folded to CR before splitting, so files with either CRLF or CR-only line
                 ' ends give the same fields.
-                line = line.Replace(vbCrLf, vbCr)
+                line = line.Replace(vbCrLf, vbCr).Replace(vbLf, vbCr)
                 buf = line.Split(vbCr)
                 Dim i As Integer = 0
                 ' The split leaves an empty element after the final line break, so the last

@@ -178,7 +178,7 @@ Public Class clsSerialPort
                     fStr = sr.ReadToEnd
                 End Using
                 '***レコード取得
-                fStr = fStr.Replace(CODE_ASC_CR & CODE_ASC_LF, CODE_ASC_CR)
+                fStr = fStr.Replace(CODE_ASC_CR & CODE_ASC_LF, CODE_ASC_CR).Replace(CODE_ASC_LF, CODE_ASC_CR)
                 Dim Records() As String = fStr.Split(CODE_ASC_CR)
 
                 Dim fCount As Integer = 0

@@ -27,7 +27,7 @@ Partial Public Class frmMain
     ''' GetEncoding throws if ENCODE_SHIFTJIS names an encoding the system does not support. As a
     ''' field initializer, that makes the form constructor fail.
     ''' </summary>
-    Private mEncoding As Text.Encoding = Text.Encoding.GetEncoding(ENCODE_SHIFTJIS)
+    Private mEncoding As System.Text.Encoding = System.Text.Encoding.GetEncoding(ENCODE_SHIFTJIS)
 
     ''' <summary>app path</summary>
     Private mAppPath As String = My.Application.Info.DirectoryPath
@@ -40,7 +40,7 @@ Partial Public Class frmMain
     Private mUnits(MAX_DEVICE_INDEX) As clsUnit
 
     ''' <summary>Name ID </summary>
-    Private mNameID() As String = New String() {"A", "B", "C", "D", "E", "F", "G", "H", "I", "J", "K", "L", "M", "N", "O", "P", "Q", "R", "S", "T", "U", "V", "W", "X", "Y", "Z"}
+    Public mNameID() As String = New String() {"A", "B", "C", "D", "E", "F", "G", "H", "I", "J", "K", "L", "M", "N", "O", "P", "Q", "R", "S", "T", "U", "V", "W", "X", "Y", "Z"}
 
     ''' <summary>Index Name ID </summary>
     Private mHTIndexID As New Hashtable
@@ -68,7 +68,11 @@ Partial Public Class frmMain
     Private mHTUnitsMass As New Hashtable
 
     ''' <summary>Gas List</summary>
-    Private mGasList()() As Integer = New Integer()() _
+    ''' <summary>
+    ''' A jagged array with one inner list per device. Each inner array is Nothing until it is
+    ''' assigned, and devices may hold lists of different lengths.
+    ''' </summary>
+    Public mGasList()() As Integer = New Integer()() _
     {
     New Integer() _
     {
@@ -168,11 +172,6 @@ Partial Public Class frmMain
 
 #Region "#### Private Structure"
 
-    Private Structure Structure_DispRange
-        Dim Max As Double
-        Dim Min As Double
-    End Structure
-
     ''' <summary>
     ''' Holds seven ranges, indices 0 to 6.
     ''' </summary>
@@ -198,12 +197,6 @@ Partial Public Class frmMain
     Private mDebugIdx1 As Integer = 0
     Private mDebugIdx2 As Integer = 0
     Private mDebugIdx3 As Integer = 0
-
-    Private Structure Struct_Debug
-        Dim dt As Date
-        Dim name As String
-        Dim value As Integer
-    End Structure
 
     Private mDebugA(MAX_DEVICE) As Struct_Debug
     ''' <summary>

@@ -500,7 +500,7 @@ Partial Public Class frmMain
             End Using
 
             'データ分割
-            strBuf = strBuf.Replace(vbCrLf, vbCr)
+            strBuf = strBuf.Replace(vbCrLf, vbCr).Replace(vbLf, vbCr)
             ' WriteLine ends every line with CR LF. Folding that to CR allows a single-character
             ' split, and the final newline leaves an empty last element, so the element count is
             ' one more than the number of written lines.

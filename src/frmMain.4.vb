@@ -374,12 +374,12 @@ Partial Public Class frmMain
     ' 公開　：Private
     Private Sub RequestReadyTerm()
         Select Case mDataLog(0).LogMethod
-            Case LOGMETHOD_MIN
+            Case clsDataLog.LOGMETHOD_MINUTE
                 mLogPeriodMinStr = Date.Now
                 ' Example: LogMinutes 60 at 09:00 sets the end to 10:00, after which CheckLogRun
                 ' stops the run.
                 mLogPeriodMinEnd = Date.Now.AddMinutes(mDataLog(0).LogMinutes)
-            Case LOGMETHOD_TIME
+            Case clsDataLog.LOGMETHOD_PERIOD
                 'NOP
 
         End Select
@@ -494,7 +494,7 @@ Partial Public Class frmMain
 
             ' Periodic logging is checked on every pass, apart from the poll timing, and only for
             ' the device at the cursor.
-            If mDataLog(0).LogCycle = LOGCYCLE_PERIODSEC Then
+            If mDataLog(0).LogCycle = clsDataLog.LOGTIMING_FREE Then
                 If Date.Now < mLogInterval(indexId) Then
                 Else
                     WriteGraphRecord(indexId)
@@ -633,7 +633,7 @@ Partial Public Class frmMain
         tsTime = New TimeSpan(tmNow.Hour, tmNow.Minute, tmNow.Second)
 
         Select Case mDataLog(0).LogMethod
-            Case LOGMETHOD_MIN
+            Case clsDataLog.LOGMETHOD_MINUTE
                 ' Equal start and end times mean no end limit. Logging runs until it is stopped by
                 ' hand, and the elapsed minutes are still shown.
                 If mLogPeriodMinStr = mLogPeriodMinEnd Then
@@ -653,7 +653,7 @@ Partial Public Class frmMain
                     RequestStop()
                 End If
 
-            Case LOGMETHOD_TIME
+            Case clsDataLog.LOGMETHOD_PERIOD
 
                 If (mDataLog(0).LogStartTime <= tsTime) AndAlso (tsTime <= mDataLog(0).LogEndTime) Then
                     blnResult = True
@@ -724,7 +724,7 @@ Partial Public Class frmMain
 
                         ' In every-time mode, one record is written per good poll. In periodic
                         ' mode, LogRun writes the records instead.
-                        If mDataLog(0).LogCycle = LOGCYCLE_EVERYTIME Then
+                        If mDataLog(0).LogCycle = clsDataLog.LOGTIMING_SYNC Then
                             WriteGraphRecord(intIndexID)
 
                             If DEBUG_LOG = 0 Then
@@ -761,7 +761,7 @@ Partial Public Class frmMain
 
         blnResult = True
         '機能：ログ取得を行うか否かIntervalをチェックしてから行う
-        If mDataLog(0).LogCycle = LOGCYCLE_PERIODSEC Then
+        If mDataLog(0).LogCycle = clsDataLog.LOGTIMING_FREE Then
             If Date.Now < mLogInterval(_index) Then
                 blnResult = False
             Else

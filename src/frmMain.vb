@@ -218,11 +218,6 @@ Partial Public Class frmMain
     Private mSerialPort As clsSerialPort
     Private mTimerLogFinish As clsThreadTimer
     Public mGasTable() As String                                            'ガステーブル
-    ''' <summary>
-    ''' A jagged array with one inner list per device. Each inner array is Nothing until it is
-    ''' assigned, and devices may hold lists of different lengths.
-    ''' </summary>
-    Public mGasList()() As Integer                                          '各Device対応取り扱いガステーブル
     Private mCmdRequest() As Struct_Request
     Private mLogPeriodMinStr As Date
     Private mLogPeriodMinEnd As Date
