@@ -312,7 +312,7 @@ Public Class clsSerialPort
                 ' before closing.
                 mSerialPort.DiscardOutBuffer()
                 mSerialPort.DiscardInBuffer()
-                Dim strRes As String = mSerialPort.ReadExisting
+                Dim strRes As String = If(mSerialPort.BytesToRead > 0, mSerialPort.ReadExisting, "")
                 mSerialPort.Close()
             End If
         Catch ex As Exception
@@ -336,7 +336,7 @@ Public Class clsSerialPort
                     ' the first reply.
                     mSerialPort.DiscardOutBuffer()
                     mSerialPort.DiscardInBuffer()
-                    Dim strRes As String = mSerialPort.ReadExisting
+                    Dim strRes As String = If(mSerialPort.BytesToRead > 0, mSerialPort.ReadExisting, "")
                 Else
                     MsgBox("ポート" & mSerialPort.PortName & "のオープンに失敗しました。" _
                      , MsgBoxStyle.Exclamation, "ポートオープンエラー")
@@ -392,7 +392,7 @@ Public Class clsSerialPort
             If mSerialPort.IsOpen = True Then
 
                 '*** バッファを捨てる
-                fBuf = mSerialPort.ReadExisting
+                fBuf = If(mSerialPort.BytesToRead > 0, mSerialPort.ReadExisting, "")
 
                 mSw.Restart()
                 '*** 送信完了待ち
@@ -422,7 +422,7 @@ Public Class clsSerialPort
                         Exit Do
                     End If
 
-                    fBuf = mSerialPort.ReadExisting()
+                    fBuf = If(mSerialPort.BytesToRead > 0, mSerialPort.ReadExisting(), "")
 
                     If fBuf <> "" Then
                         fReceived = fReceived & fBuf

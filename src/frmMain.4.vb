@@ -539,12 +539,14 @@ Partial Public Class frmMain
                             If Get_ModelInfo(UnitInfo, strIdOld) Then
                                 mHTUnitInfo(strIdOld) = UnitInfo
                                 mDataLog(indexId).DeviceSerial = UnitInfo.SerialNum
+                                Get_Fluid(indexId, UnitInfo.ModelType, UnitInfo.SoftVerMajor)
                             Else
                                 mHTUnitInfo(strIdOld) = UnitInfo
                                 SetLogStatus(indexId, COMSTAT_NOREPLY)  '応答なし
                             End If
                         ElseIf UnitInfo.SerialNum = -1 Then
-                            ' DLF
+                            ' DLF: a unit that did not answer its model-info read is passed over.
+                            arrayPos = (arrayPos + 1) Mod mLogDevicesA.Length
                         Else
                             ' 切替判定（ACS)（シリアルで表示）
 
@@ -573,7 +575,7 @@ Partial Public Class frmMain
                     End If
 
                     If currentTime < Date.Now Then
-                        currentTime = currentTime.AddMilliseconds((Date.Now - currentTime).Milliseconds)
+                        currentTime = currentTime.AddMilliseconds((Date.Now - currentTime).TotalMilliseconds)
                         mDebugAdj += 1
                     End If
 
