@@ -328,8 +328,8 @@ Partial Public Class frmMain
         ' MaxDate is widened before MinDate is set, because a DateTimePicker rejects a MinDate
         ' later than its MaxDate.
         dtpLogStart.MaxDate = DateTime.MaxValue.AddYears(-10)
-        If -1 < cmbDeviceName.SelectedIndex Then
-            dtpLogStart.MinDate = mGraphic(cmbDeviceName.SelectedIndex).StartDateTime
+        If -1 < cmbDeviceName.SelectedIndex AndAlso cmbDeviceName.SelectedIndex < mLogDevicesA.Length Then
+            dtpLogStart.MinDate = mGraphic(mHTIndexID.Item(mLogDevicesA(cmbDeviceName.SelectedIndex))).StartDateTime
         Else
             dtpLogStart.MinDate = Date.Now()
         End If
@@ -357,12 +357,13 @@ Partial Public Class frmMain
         End If
 
         If -1 < cmbDeviceName.SelectedIndex Then
-            dtpLogTerm.MaxDate = mGraphic(cmbDeviceName.SelectedIndex).FinishDateTime
+            dtpLogTerm.MaxDate = mGraphic(mHTIndexID.Item(mLogDevicesA(cmbDeviceName.SelectedIndex))).FinishDateTime
         Else
             dtpLogTerm.MaxDate = Date.Now()
         End If
-        ' One second below the end bound, so a chosen start is always earlier than the latest end.
-        dtpLogStart.MaxDate = dtpLogTerm.MaxDate.AddSeconds(-1)
+        ' One second below the end bound, so a chosen start is always earlier than the latest end,
+        ' but not below the start bound when the run lasted under a second.
+        dtpLogStart.MaxDate = If(dtpLogTerm.MaxDate.AddSeconds(-1) < dtpLogStart.MinDate, dtpLogStart.MinDate, dtpLogTerm.MaxDate.AddSeconds(-1))
         dtpLogStart.Enabled = True
         dtpLogTerm.Enabled = dtpLogStart.Checked
         btnDrawTerm.Enabled = dtpLogStart.Checked

@@ -1,4 +1,5 @@
 Imports System.Collections.Concurrent
+Imports System.Reflection
 Imports System.Threading
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
@@ -46,5 +47,46 @@ Public Module UiThread
         If Not f.Visible Then f.Show()
         Application.DoEvents()
         Return f
+    End Function
+
+    ''' <summary>A private field of the form, such as its clsSerialPort.</summary>
+    Public Function Field(ByVal f As Object, ByVal name As String) As Object
+        Return f.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(f)
+    End Function
+
+    ''' <summary>Ticks exactly the given units, points the port at the stand-in and opens it.</summary>
+    Public Function OpenWith(ByVal ParamArray ids() As String) As FlowViewer.frmMain
+        Dim f = MainForm()
+        For i As Integer = 0 To 25
+            f.dgvMonitor1("ColumnUse", i).Value = ids.Contains(f.dgvMonitor1("ColumnID", i).Value)
+        Next
+        Dim port As FlowViewer.clsSerialPort = Field(f, "mSerialPort")
+        If Not port.IsOpen Then
+            port.PortName = StandInDevice.PortName
+            f.btnPortOpen.PerformClick()
+        End If
+        Return f
+    End Function
+
+    ''' <summary>
+    ''' Starts requests with the program's own button and stops them with it once done() holds or
+    ''' the time is up (LogRun keeps the UI thread until then, running a timer through DoEvents).
+    ''' </summary>
+    Public Sub RunRequests(ByVal f As FlowViewer.frmMain, ByVal done As Func(Of Boolean), Optional ByVal seconds As Integer = 30)
+        Dim deadline As DateTime = DateTime.Now.AddSeconds(seconds)
+        Using t As New System.Windows.Forms.Timer With {.Interval = 100}
+            AddHandler t.Tick, Sub()
+                                   If done() OrElse DateTime.Now > deadline Then
+                                       t.Stop()
+                                       If f.btnRequestStart.Text = "停止" Then f.btnRequestStart.PerformClick()
+                                   End If
+                               End Sub
+            t.Start()
+            f.btnRequestStart.PerformClick()
+        End Using
+    End Sub
+
+    Public Function Cell(ByVal f As FlowViewer.frmMain, ByVal column As String, ByVal id As String) As String
+        Return CStr(f.dgvMonitor1(column, AscW(id) - AscW("A"c)).Value)
     End Function
 End Module
