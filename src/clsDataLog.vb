@@ -368,7 +368,7 @@ LINE_EXIT:
                     ' This is elapsed time since the last LogStart. Starting at 09:00:00 and
                     ' writing at 10:02:05 gives "01:02:05".
                     Dim r As TimeSpan = w.Subtract(mStartDateTime)
-                    _time = r.Hours.ToString("0#") & ":" & r.Minutes.ToString("0#") & ":" & r.Seconds.ToString("0#")
+                    _time = Int(r.TotalHours).ToString("0#") & ":" & r.Minutes.ToString("0#") & ":" & r.Seconds.ToString("0#")
                 Case Else
                     _date = w.ToShortDateString
                     _time = w.ToLongTimeString
@@ -384,6 +384,7 @@ LINE_EXIT:
         End Get
         Set(ByVal value As String)
             mLogSettings.SavePath = value
+            mMySavePath = value & "FV2_" & mMyIdNum & "\"
         End Set
     End Property
     Public Property SaveMethod As Integer

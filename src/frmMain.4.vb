@@ -379,7 +379,7 @@ Partial Public Class frmMain
                 mLogPeriodMinStr = Date.Now
                 ' Example: LogMinutes 60 at 09:00 sets the end to 10:00, after which CheckLogRun
                 ' stops the run.
-                mLogPeriodMinEnd = Date.Now.AddMinutes(mDataLog(0).LogMinutes)
+                mLogPeriodMinEnd = mLogPeriodMinStr.AddMinutes(mDataLog(0).LogMinutes)
             Case clsDataLog.LOGMETHOD_PERIOD
                 'NOP
 
@@ -487,6 +487,7 @@ Partial Public Class frmMain
         uiDebug = False
         Dim strIdOld As String
         Dim UnitInfo As New clsUnit
+        Dim blnLogTerm As Boolean = False   ' whether the last check found the run inside its window
 
         Do
             'ログをテキストに出力する
@@ -494,8 +495,8 @@ Partial Public Class frmMain
             indexId = mHTIndexID.Item(mLogDevicesA(arrayPos))
 
             ' Periodic logging is checked on every pass, apart from the poll timing, and only for
-            ' the device at the cursor.
-            If mDataLog(0).LogCycle = clsDataLog.LOGTIMING_FREE Then
+            ' the device at the cursor, while the run is inside its window.
+            If blnLogTerm AndAlso mDataLog(0).LogCycle = clsDataLog.LOGTIMING_FREE Then
                 If Date.Now < mLogInterval(indexId) Then
                 Else
                     WriteGraphRecord(indexId)
@@ -529,7 +530,8 @@ Partial Public Class frmMain
                 nextRequestTime = currentTime.AddMilliseconds(-2)
 
                 If mSerialPort.IsOpen Then
-                    If CheckLogRun() Then
+                    blnLogTerm = CheckLogRun()
+                    If blnLogTerm Then
                         ' 機能：ログデバイスチェックボックスがOnで、時間条件が満足されたときの処理
                         strIdOld = mNameID(indexId)
                         UnitInfo = mHTUnitInfo(strIdOld)

@@ -86,6 +86,19 @@ Public Module UiThread
         End Using
     End Sub
 
+    ''' <summary>Runs act on the first open form of type T once it shows (a modal dialog too).</summary>
+    Public Sub WhenShown(Of T As Form)(ByVal act As Action(Of T))
+        Dim timer As New System.Windows.Forms.Timer With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   Dim dlg As T = Application.OpenForms.OfType(Of T)().FirstOrDefault()
+                                   If dlg IsNot Nothing AndAlso dlg.Visible Then
+                                       timer.Dispose()
+                                       act(dlg)
+                                   End If
+                               End Sub
+        timer.Start()
+    End Sub
+
     Public Function Cell(ByVal f As FlowViewer.frmMain, ByVal column As String, ByVal id As String) As String
         Return CStr(f.dgvMonitor1(column, AscW(id) - AscW("A"c)).Value)
     End Function
