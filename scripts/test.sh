@@ -9,5 +9,10 @@ export HOME="$FV_TMP/home" XDG_CONFIG_HOME="$FV_TMP/home/.config"
 mkdir -p "$XDG_CONFIG_HOME"
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe 2>/dev/null || true)
 [ -n "$runner" ] || runner=$(ls /root/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
-timeout 1500 xvfb-run -a -s "-screen 0 1280x1024x24" \
-  mono "$runner" tests/FlowViewer.Tests/bin/Debug/net48/FlowViewer.Tests.dll -parallel none "$@"
+run() {
+  timeout 1500 xvfb-run -a -s "-screen 0 1280x1024x24" \
+    mono "$runner" tests/FlowViewer.Tests/bin/Debug/net48/FlowViewer.Tests.dll -parallel none "$@" 2>&1 | tee "$FV_TMP/test.log"
+  return "${PIPESTATUS[0]}"
+}
+# Mono's X11 start-up now and then fails under a new Xvfb (XplatUIX11.SetDisplay): run once more then.
+run "$@" || { grep -q "XplatUIX11.SetDisplay" "$FV_TMP/test.log" && echo "X11 start-up failed; running again" && run "$@"; }

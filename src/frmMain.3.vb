@@ -543,10 +543,10 @@ Partial Public Class frmMain
             blnResult = True
 
             'グラフ用の設定読込
-            If 36 < strBufArray.Length Then
+            If 28 < strBufArray.Length Then
 
                 ' 最大値設定
-                strLineArry = strBufArray(31).Split(CChar(","))
+                strLineArry = strBufArray(26).Split(CChar(","))
                 With nudFlowMH
                     ' CInt rounds to the nearest whole number with halves to even, so a saved
                     ' "2.5" loads as 2.
@@ -557,7 +557,7 @@ Partial Public Class frmMain
                 End With
 
                 ' 最小値設定
-                strLineArry = strBufArray(32).Split(CChar(","))
+                strLineArry = strBufArray(27).Split(CChar(","))
                 With nudFlowML
                     If IsNumeric(strLineArry(1)) Then .Maximum = CInt(strLineArry(1))
                     If IsNumeric(strLineArry(2)) Then .Minimum = CInt(strLineArry(2))
@@ -566,7 +566,7 @@ Partial Public Class frmMain
                 End With
 
                 ' 表示クリア
-                If strBufArray(33) = "True" Then
+                If strBufArray(28) = "True" Then
                     ' WriteLine of a Boolean writes "True" or "False", so only "True" restores the
                     ' check.
                     chkGraphClear.Checked = True

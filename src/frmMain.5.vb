@@ -302,8 +302,8 @@ Partial Public Class frmMain
         ' flow controls untouched.
         If _disp1.Length = 7 Then
             ' InStr is 1-based, so "012.345" gives 7 - 4 = 3 decimals. With no dot, InStr returns
-            ' 0 and iDec is 7, so mDispRange needs entries 0 through 7.
-            iDec = 7 - InStr(_disp1, ".") 'Get Decimal Point Count
+            ' 0 and the value has no decimals.
+            iDec = If(InStr(_disp1, ".") = 0, 0, 7 - InStr(_disp1, ".")) 'Get Decimal Point Count
         Else
             Exit Sub
         End If
@@ -380,7 +380,8 @@ Partial Public Class frmMain
 
     Private Sub cmbDeviceName_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbDeviceName.SelectedIndexChanged
         Dim iIdx As Integer = CType(sender, ComboBox).SelectedIndex
-        Dim iId As Integer = CInt(mHTIndexID(mLogDevicesA(iIdx)))
+        ' No selection (the list is being emptied) gives -1.
+        Dim iId As Integer = If(iIdx = -1, -1, CInt(mHTIndexID(mLogDevicesA(iIdx))))
 
         If -1 < iId Then
             SetGraphArea(iId)
