@@ -44,9 +44,9 @@ Public Class frmGasSelect
     Private Sub btnSetptWrite_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSetptWrite.Click
         If cmbSelectGas.SelectedIndex <> -1 Then
             ' The number is the index of the first entry in mGasTable equal to the chosen item.
-            ' Cancel closes without touching ChangeGasNumber.
+            ' Cancel closes without touching ChangeGasNumber, and without DialogResult OK.
             frmMain.ChangeGasNumber = Array.IndexOf(frmMain.mGasTable, cmbSelectGas.SelectedItem) 'make the string of gas readable for the unit
-            Close()
+            DialogResult = DialogResult.OK
         Else
             cmbSelectGas.Focus()
         End If

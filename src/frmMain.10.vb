@@ -91,9 +91,9 @@ Partial Public Class frmMain
                 If IsNumeric(oldSetpoint) Then
                     unitId = dgv(1, dgv.CurrentRow.Index).Value
                     Using frm As New frmSetPoint(unitId, oldSetpoint)
-                        frm.ShowDialog()
+                        If frm.ShowDialog() <> DialogResult.OK Then Exit Sub
                     End Using
-                    ' A request is queued only when the value actually changed. Slot 3 carries
+                    ' A request is queued only when the dialog was accepted and the value changed. Slot 3 carries
                     ' setpoint changes, and a later edit overwrites a request still pending in
                     ' that slot.
                     If oldSetpoint <> ChangeSetPoint Then
@@ -108,7 +108,7 @@ Partial Public Class frmMain
                 ' fails.
                 unit = CType(mHTUnitInfo(unitId), clsUnit)
                 Using frm As New frmGasSelect(unitId, oldGas, unit.SoftVerMajor)
-                    frm.ShowDialog()
+                    If frm.ShowDialog() <> DialogResult.OK Then Exit Sub
                 End Using
                 ' ChangeGasNumber must be a valid index into mGasTable. The comparison is by gas
                 ' name, not number.

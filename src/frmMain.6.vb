@@ -666,11 +666,11 @@ Partial Public Class frmMain
 	''' <summary>
 	''' 制御中の表示切り替え
 	''' </summary>
-	Private Sub chkUserLock_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles chkUserLock1.CheckedChanged, chkUserLock2.CheckedChanged, chkUserLock3.CheckedChanged
+	Private Sub chkUserLock_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles chkUserLock1.Click, chkUserLock2.Click, chkUserLock3.Click
 		'sender.Tag:変更したチェックボックスを判定する
 		Dim unitName As String = ""
 		Dim cmdLock As String = ""
-		' Programmatic changes to Checked also raise this handler and so queue a lock or unlock.
+		' Only the user's click raises this handler: Set_UnitID setting Checked from R18 queues nothing.
 		If (CType(sender, CheckBox).Checked) Then
 			cmdLock = "$$L"
 		Else

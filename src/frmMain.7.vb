@@ -417,8 +417,8 @@ Partial Public Class frmMain
         Try
             ' Register 47 holds two values, so it is read first and the current pressure averaging
             ' is written back with the new flow averaging.
-            Read_Reg47(_id, _maxFlowAve, _pressAve, "")
-            Write_Reg47(_id, _flowAve, _pressAve, "")
+            ' Without the current value the write would set the other averaging to 1, so it is skipped.
+            If Read_Reg47(_id, _maxFlowAve, _pressAve, "") Then Write_Reg47(_id, _flowAve, _pressAve, "")
         Catch ex As Exception
             ShowWarningMessage(ex, Me.Name, "Set_FlowAve")
         End Try
@@ -431,8 +431,7 @@ Partial Public Class frmMain
         Try
             ' Keeps the first value read from register 47 and replaces only the pressure
             ' averaging.
-            Read_Reg47(_id, _maxFlowAve, _read_pressAve, "")
-            Write_Reg47(_id, _maxFlowAve, _pressAve, "")
+            If Read_Reg47(_id, _maxFlowAve, _read_pressAve, "") Then Write_Reg47(_id, _maxFlowAve, _pressAve, "")
         Catch ex As Exception
             ShowWarningMessage(ex, Me.Name, "Set_PressAve")
         End Try

@@ -37,7 +37,7 @@ Public Class frmSetPoint
         ByVal e As System.EventArgs) Handles btnSetptWrite.Click
 
         frmMain.ChangeSetPoint = nudSetptValue.Value.ToString
-        Me.Close()
+        Me.DialogResult = DialogResult.OK
 
     End Sub
 

@@ -3,9 +3,10 @@
 ' and answers each command ending in CR with one line ending in CR, for several units at once.
 ' Every unit keeps its registers and state in memory, and each reply is computed from them.
 '
-' Usage: FlowDevice.exe PORT ID:TYPE[:T] ...   e.g.  FlowDevice.exe /dev/ttyUSB91 A:MC:T B:L C:M
-'   TYPE is M, MC, MB, MCR (mass) or L, LC, LB, LCR (liquid); a C in it makes a controller and
-'   :T gives the unit a totalizer. A unit ID that is not listed gets no answer.
+' Usage: FlowDevice.exe PORT ID:TYPE[:T][:-n] ...   e.g.  FlowDevice.exe /dev/ttyUSB91 A:MC:T B:L C:M
+'   TYPE is M, MC, MB, MCR (mass) or L, LC, LB, LCR (liquid); a C in it makes a controller,
+'   :T gives the unit a totalizer and :-n leaves register n out of it (its read and write get a
+'   reply with no "="). A unit ID that is not listed gets no answer.
 Imports System.Globalization
 Imports System.IO.Ports
 
@@ -14,7 +15,7 @@ Public Class FlowUnit
     Public ReadOnly ModelType As String
     Public ReadOnly Registers As New Dictionary(Of Integer, Integer)
     ''' <summary>Registers that the unit does not implement: their read has no "=".</summary>
-    Public Shared ReadOnly Reserved As Integer() = {120, 121, 122, 123}
+    Public ReadOnly Reserved As New List(Of Integer) From {120, 121, 122, 123}
     Public Flow As Double               ' actual flow, in full-scale units
     Public SetPoint As Double
     Public Total As Double
@@ -22,9 +23,11 @@ Public Class FlowUnit
     Public Const Bias As Double = 0.002 ' sensor zero offset, as a share of full scale
     Private mLast As DateTime = DateTime.Now
 
-    Public Sub New(ByVal id As String, ByVal modelType As String, ByVal totalizer As Boolean)
+    Public Sub New(ByVal id As String, ByVal modelType As String, ByVal options As IEnumerable(Of String))
         Me.Id = id
         Me.ModelType = modelType
+        Dim totalizer As Boolean = options.Contains("T")
+        Reserved.AddRange(options.Where(Function(o) o.StartsWith("-")).Select(Function(o) -CInt(o)))
         Dim code As Integer = New Dictionary(Of String, Integer) From {
             {"M", 6}, {"MC", 7}, {"L", 8}, {"LC", 9}, {"MB", 12}, {"MCR", 13}, {"LB", 14}, {"LCR", 15}}(modelType)
         For r As Integer = 0 To 255
@@ -164,13 +167,13 @@ End Class
 Public Module Program
     Public Function Main(ByVal args() As String) As Integer
         If args.Length < 2 Then
-            Console.Error.WriteLine("usage: FlowDevice PORT ID:TYPE[:T] ...")
+            Console.Error.WriteLine("usage: FlowDevice PORT ID:TYPE[:T][:-n] ...")
             Return 2
         End If
         Dim units As New Dictionary(Of String, FlowUnit)
         For Each a As String In args.Skip(1)
             Dim p() As String = a.Split(":"c)
-            units(p(0)) = New FlowUnit(p(0), p(1).ToUpperInvariant(), p.Length > 2 AndAlso p(2).ToUpperInvariant() = "T")
+            units(p(0)) = New FlowUnit(p(0), p(1).ToUpperInvariant(), p.Skip(2).Select(Function(o) o.ToUpperInvariant()))
         Next
         Using port As New SerialPort(args(0), 19200, Parity.None, 8, StopBits.One)
             port.Open()

@@ -21,7 +21,7 @@ Public Class StandInDevice
             Threading.Thread.Sleep(100)
         Next
         Dim exe As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "FlowDevice.exe")
-        mDevice = New Process With {.StartInfo = New ProcessStartInfo("mono", """" & exe & """ " & DevicePort & " A:MC:T B:L C:M") With {
+        mDevice = New Process With {.StartInfo = New ProcessStartInfo("mono", """" & exe & """ " & DevicePort & " A:MC:T B:L C:M E:MC:-47") With {
             .UseShellExecute = False, .RedirectStandardOutput = True}}
         AddHandler mDevice.OutputDataReceived, Sub(s, e)
                                                    If e.Data Is Nothing Then Return

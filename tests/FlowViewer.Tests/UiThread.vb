@@ -99,6 +99,33 @@ Public Module UiThread
         timer.Start()
     End Sub
 
+    ''' <summary>A step for RunSteps: what to do, then what must hold before the next step.</summary>
+    Public Function Stage(ByVal act As Action, ByVal until As Func(Of Boolean)) As Tuple(Of Action, Func(Of Boolean))
+        Return Tuple.Create(act, until)
+    End Function
+
+    ''' <summary>Runs requests and takes the steps one after another while they run; fails at a step that does not finish.</summary>
+    Public Sub RunSteps(ByVal f As FlowViewer.frmMain, ByVal seconds As Integer, ByVal ParamArray steps() As Tuple(Of Action, Func(Of Boolean)))
+        Dim i As Integer = 0
+        Dim begun As Boolean = False
+        RunRequests(f, Function()
+                           If Not begun Then
+                               begun = True
+                               steps(i).Item1.Invoke()
+                           ElseIf steps(i).Item2.Invoke() Then
+                               i += 1
+                               begun = False
+                           End If
+                           Return i >= steps.Length
+                       End Function, seconds)
+        Assert.True(i >= steps.Length, "step " & (i + 1) & " of " & steps.Length & " did not finish")
+    End Sub
+
+    ''' <summary>A click as the user gives it (a check box toggles itself, then raises Click).</summary>
+    Public Sub UserClick(ByVal c As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
     Public Function Cell(ByVal f As FlowViewer.frmMain, ByVal column As String, ByVal id As String) As String
         Return CStr(f.dgvMonitor1(column, AscW(id) - AscW("A"c)).Value)
     End Function
