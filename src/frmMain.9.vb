@@ -173,6 +173,8 @@ Partial Public Class frmMain
         Dim _m_matkaVal As Integer
 
         If Not IsPortOpen() Then Exit Sub
+        ' A monitor reset while no scan runs must not stop this one.
+        mBlmStopReadRegisterAll = False
 
         Try
             ClearDgvDiag(MAX_REGISTER)
@@ -209,6 +211,7 @@ Partial Public Class frmMain
                     End If
                     For _reg = _start_reg To _end_reg
                         SetDgvDiag(_reg, "", MAX_REGISTER)
+                        _regVal = ""
                         ' RETRY is 3, so this allows up to 4 reads per register.
                         For _i = 0 To RETRY
                             If Not IsPortOpen() Then

@@ -126,6 +126,19 @@ Public Module UiThread
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
     End Sub
 
+    ''' <summary>Answers the next message box that shows with the given result.</summary>
+    Public Sub AnswerMessageBox(ByVal result As DialogResult)
+        Dim timer As New System.Windows.Forms.Timer With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   Dim box As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType().Name = "MessageBoxForm" AndAlso x.Visible)
+                                   If box IsNot Nothing Then
+                                       timer.Dispose()
+                                       box.DialogResult = result
+                                   End If
+                               End Sub
+        timer.Start()
+    End Sub
+
     Public Function Cell(ByVal f As FlowViewer.frmMain, ByVal column As String, ByVal id As String) As String
         Return CStr(f.dgvMonitor1(column, AscW(id) - AscW("A"c)).Value)
     End Function
