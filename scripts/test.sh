@@ -4,11 +4,10 @@ set -eu
 source "$(dirname "$0")/env.sh"
 cd "$FV_ROOT"
 dotnet build tests/FlowViewer.Tests/FlowViewer.Tests.vbproj -nologo -v q
+runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
 # A clean settings and documents folder for each run.
 export HOME="$FV_TMP/home" XDG_CONFIG_HOME="$FV_TMP/home/.config"
 mkdir -p "$XDG_CONFIG_HOME"
-runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe 2>/dev/null || true)
-[ -n "$runner" ] || runner=$(ls /root/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
 run() {
   timeout 1500 xvfb-run -a -s "-screen 0 1280x1024x24" \
     mono "$runner" tests/FlowViewer.Tests/bin/Debug/net48/FlowViewer.Tests.dll -parallel none "$@" 2>&1 | tee "$FV_TMP/test.log"
