@@ -312,7 +312,7 @@ Public Class clsSerialPort
                 ' before closing.
                 mSerialPort.DiscardOutBuffer()
                 mSerialPort.DiscardInBuffer()
-                Dim strRes As String = If(mSerialPort.BytesToRead > 0, mSerialPort.ReadExisting, "")
+                Dim strRes As String = ReadPending()
                 mSerialPort.Close()
             End If
         Catch ex As Exception
@@ -336,7 +336,7 @@ Public Class clsSerialPort
                     ' the first reply.
                     mSerialPort.DiscardOutBuffer()
                     mSerialPort.DiscardInBuffer()
-                    Dim strRes As String = If(mSerialPort.BytesToRead > 0, mSerialPort.ReadExisting, "")
+                    Dim strRes As String = ReadPending()
                 Else
                     MsgBox("ポート" & mSerialPort.PortName & "のオープンに失敗しました。" _
                      , MsgBoxStyle.Exclamation, "ポートオープンエラー")
@@ -378,6 +378,13 @@ Public Class clsSerialPort
                , MsgBoxStyle.Exclamation, "ポート設定エラー")
     End Sub
     ''' <summary>
+    ''' The text waiting in the input buffer, or "" when there is none. Mono's ReadExisting with
+    ''' nothing waiting blocks for ReadTimeout and then throws, so it is called only when bytes wait.
+    ''' </summary>
+    Private Function ReadPending() As String
+        Return If(mSerialPort.BytesToRead > 0, mSerialPort.ReadExisting(), "")
+    End Function
+    ''' <summary>
     ''' Sends _send plus CR and collects the reply until a CR arrives. _timeout covers the first
     ''' bytes. After each chunk without a CR, the window restarts with the shorter mHTTimeOut value.
     ''' Returns True with the text before the last CR; otherwise _recv is "". A closed port returns
@@ -392,7 +399,7 @@ Public Class clsSerialPort
             If mSerialPort.IsOpen = True Then
 
                 '*** バッファを捨てる
-                fBuf = If(mSerialPort.BytesToRead > 0, mSerialPort.ReadExisting, "")
+                fBuf = ReadPending()
 
                 mSw.Restart()
                 '*** 送信完了待ち
@@ -422,7 +429,7 @@ Public Class clsSerialPort
                         Exit Do
                     End If
 
-                    fBuf = If(mSerialPort.BytesToRead > 0, mSerialPort.ReadExisting(), "")
+                    fBuf = ReadPending()
 
                     If fBuf <> "" Then
                         fReceived = fReceived & fBuf
