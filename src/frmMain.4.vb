@@ -550,6 +550,10 @@ Partial Public Class frmMain
                         ElseIf UnitInfo.SerialNum = -1 Then
                             ' DLF: a unit that did not answer its model-info read is passed over.
                             arrayPos = (arrayPos + 1) Mod mLogDevicesA.Length
+                            If arrayPos = 0 Then
+                                blnTopDraw = True
+                                blnTopRegister = True
+                            End If
                         Else
                             ' 切替判定（ACS)（シリアルで表示）
 

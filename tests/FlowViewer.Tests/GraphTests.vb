@@ -29,6 +29,22 @@ Public Class GraphTests
     End Sub
 
     <Fact>
+    Public Sub TheGraphIsRedrawnWhenTheRoundEndsOnAUnitThatDoesNotAnswer()
+        UiThread.Run(Sub()
+                         ' D, last in the list, is not held by the stand-in and is passed over.
+                         Dim f = UiThread.OpenWith("A", "D")
+                         UiThread.RunSteps(f, 40,
+                            Stage(Sub() Return, Function() Cell(f, "ColumnState", "D") = "無応答"),
+                            Stage(Sub()
+                                      f.tabMain.SelectedIndex = 1
+                                      f.cmbDeviceName.SelectedIndex = 0
+                                      f.picGraph.Image = Nothing
+                                  End Sub, Function() f.picGraph.Image IsNot Nothing))
+                         f.tabMain.SelectedIndex = 0
+                     End Sub)
+    End Sub
+
+    <Fact>
     Public Sub TheDatePickersTakeTheShownUnitsSpan()
         UiThread.Run(Sub()
                          Dim f = UiThread.OpenWith("A")
