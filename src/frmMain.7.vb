@@ -331,6 +331,7 @@ Partial Public Class frmMain
                             _result = mSerialPort.WriteCommand(.id, .val, _errmsg)
                         Case 6
                             _result = mSerialPort.WriteCommand(.id, .val, _errmsg)
+                            Get_Fluid(mHTIndexID(.id), _unitInfo.ModelType, _unitInfo.SoftVerMajor)
                         Case 3
                             ' Setpoint requests in slot 3 come from both the manual and the timed
                             ' sequence handlers, so the latest one queued wins.

@@ -118,7 +118,7 @@ Public Class UserTests
                                                                                         d.btnSetptWrite.PerformClick()
                                                                                     End Sub)
                                       DoubleClickCell(f, 3)
-                                  End Sub, Function() Sent(t, "A$$7")),
+                                  End Sub, Function() Sent(t, "A$$7") AndAlso Cell(f, "ColumnGas", "A") = "He"),
                             Stage(Sub() f.btnUserValveClose1.PerformClick(), Function() True))
                      End Sub)
     End Sub
