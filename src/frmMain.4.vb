@@ -488,6 +488,16 @@ Partial Public Class frmMain
         Dim strIdOld As String
         Dim UnitInfo As New clsUnit
         Dim blnLogTerm As Boolean = False   ' whether the last check found the run inside its window
+        ' Moves the cursor to the next device. Wrapping back to 0 marks one full round over the
+        ' device list. Only then may the graph and register views redraw.
+        Dim nextDevice As Action = Sub()
+                                       arrayPos += 1
+                                       If arrayPos >= mLogDevicesA.Length Then
+                                           arrayPos = 0
+                                           blnTopDraw = True
+                                           blnTopRegister = True
+                                       End If
+                                   End Sub
 
         Do
             'ログをテキストに出力する
@@ -549,11 +559,7 @@ Partial Public Class frmMain
                             End If
                         ElseIf UnitInfo.SerialNum = -1 Then
                             ' DLF: a unit that did not answer its model-info read is passed over.
-                            arrayPos = (arrayPos + 1) Mod mLogDevicesA.Length
-                            If arrayPos = 0 Then
-                                blnTopDraw = True
-                                blnTopRegister = True
-                            End If
+                            nextDevice()
                         Else
                             ' 切替判定（ACS)（シリアルで表示）
 
@@ -563,15 +569,7 @@ Partial Public Class frmMain
                                 Get_Data(indexId, UnitInfo.ModelType)
                                 'ユーザー画面のオートセットポイント画面処理
                                 UserSetpuAuto()
-
-                                ' Wrapping back to 0 marks one full round over the device list.
-                                ' Only then may the graph and register views redraw.
-                                arrayPos += 1
-                                If arrayPos >= mLogDevicesA.Length Then
-                                    arrayPos = 0
-                                    blnTopDraw = True
-                                    blnTopRegister = True
-                                End If
+                                nextDevice()
 
                                 ShowDebug()
                             End If
