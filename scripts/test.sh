@@ -13,5 +13,10 @@ run() {
     mono "$runner" tests/FlowViewer.Tests/bin/Debug/net48/FlowViewer.Tests.dll -parallel none "$@" 2>&1 | tee "$FV_TMP/test.log"
   return "${PIPESTATUS[0]}"
 }
-# Mono's X11 start-up now and then fails under a new Xvfb (XplatUIX11.SetDisplay): run once more then.
-run "$@" || { grep -q "XplatUIX11.SetDisplay" "$FV_TMP/test.log" && echo "X11 start-up failed; running again" && run "$@"; }
+# Mono's X11 start-up now and then fails under a new Xvfb (XplatUIX11.SetDisplay): run again then
+# (up to three times in all).
+for try in 1 2 3; do
+  rc=0; run "$@" || rc=$?
+  [ "$rc" -ne 0 ] && [ "$try" -lt 3 ] && grep -q "XplatUIX11.SetDisplay" "$FV_TMP/test.log" || exit "$rc"
+  echo "X11 start-up failed; running again"
+done
