@@ -2,12 +2,6 @@ Imports System.Reflection
 
 <Collection("device")>
 Public Class GraphTests
-    Private ReadOnly mDevice As StandInDevice
-
-    Public Sub New(ByVal device As StandInDevice)
-        mDevice = device
-    End Sub
-
     Private Shared Function Graph(ByVal f As FlowViewer.frmMain, ByVal id As String) As FlowViewer.clsGraphic
         Return CType(UiThread.Field(f, "mGraphic"), FlowViewer.clsGraphic())(AscW(id) - AscW("A"c))
     End Function

@@ -3,12 +3,7 @@ Imports System.Text
 
 <Collection("device")>
 Public Class LogTests
-    Private ReadOnly mDevice As StandInDevice
     Private Shared ReadOnly ShiftJis As Encoding = Encoding.GetEncoding(932)
-
-    Public Sub New(ByVal device As StandInDevice)
-        mDevice = device
-    End Sub
 
     ''' <summary>Sets the log settings through 設定 > ログ設定 and its OK button.</summary>
     Private Shared Sub SetLog(ByVal f As FlowViewer.frmMain, ByVal folder As String, ByVal setup As Action(Of FlowViewer.frmLogSettings))
