@@ -68,10 +68,10 @@ Partial Public Class frmMain
     Private mHTUnitsMass As New Hashtable
 
     ''' <summary>Gas List</summary>
-    ''' <summary>
+    ''' <remarks>
     ''' A jagged array with one inner list per device. Each inner array is Nothing until it is
     ''' assigned, and devices may hold lists of different lengths.
-    ''' </summary>
+    ''' </remarks>
     Public mGasList()() As Integer = New Integer()() _
     {
     New Integer() _
