@@ -69,10 +69,13 @@ Public Class FlowUnit
     End Property
     Public ReadOnly Property FullScale As Double
         Get
-            Dim v As Integer = Registers(32)
-            Return CInt((v And &HFFF0) * 500 / 1024) / 10 ^ (v And 7)
+            Return ScaleOf(Registers(32))
         End Get
     End Property
+    ''' <summary>A full scale as a register holds it: value bits in the upper 12, decimals in the lower 3.</summary>
+    Private Shared Function ScaleOf(ByVal v As Integer) As Double
+        Return CInt((v And &HFFF0) * 500 / 1024) / 10 ^ (v And 7)
+    End Function
 
     ''' <summary>Moves the flow toward the setpoint and adds it to the total, for the time since the last call.</summary>
     Public Sub Advance(ByVal now As DateTime)
@@ -148,7 +151,7 @@ Public Class FlowUnit
         End If
         If cmd.StartsWith("fpf ") AndAlso Integer.TryParse(cmd.Substring(4), n) Then
             Select Case n
-                Case 2 : Return Id & " " & (CInt((Registers(40) And &HFFF0) * 500 / 1024) / 10 ^ (Registers(40) And 7)).ToString(CultureInfo.InvariantCulture) & " 10 PSIA"
+                Case 2 : Return Id & " " & ScaleOf(Registers(40)).ToString(CultureInfo.InvariantCulture) & " 10 PSIA"
                 Case 3 : Return Id & " 100 2 C"
                 Case 4 : Return Id & " " & FullScale.ToString(CultureInfo.InvariantCulture) & " 7 LPM"
                 Case 5 : Return Id & " " & FullScale.ToString(CultureInfo.InvariantCulture) & " 7 SLPM"
