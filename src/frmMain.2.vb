@@ -569,7 +569,7 @@ Partial Public Class frmMain
         mGasTable(&H75) = "R-507A"
 
         mGasTable(&H17) = "C-2"   'Special Gas
-        mGasTable(&H16) = "C-75"
+        mGasTable(&H16) = "C-8"
         mGasTable(&H15) = "C-10"
         mGasTable(&H8C) = "C-15"
         mGasTable(&H8D) = "C-20"
