@@ -102,6 +102,8 @@ Public Class UserTests
         UiThread.Run(Sub()
                          Dim f = UiThread.OpenWith("A")
                          Dim t As DateTime = DateTime.Now
+                         Dim until As DateTime
+                         Dim shown As Decimal
                          UiThread.RunSteps(f, 40,
                             Stage(Sub() Return, Function() Cell(f, "ColumnSetpt", "A") <> "---"),
                             Stage(Sub()
@@ -112,6 +114,15 @@ Public Class UserTests
                                       DoubleClickCell(f, 8)
                                   End Sub, Function() Sent(t, "A16000") AndAlso Cell(f, "ColumnSetpt", "A") = "25.00"),
                             Stage(Sub()
+                                      ' Opened again and written as it shows, the setpoint stays.
+                                      UiThread.WhenShown(Of FlowViewer.frmSetPoint)(Sub(d)
+                                                                                       shown = d.nudSetptValue.Value
+                                                                                       d.btnSetptWrite.PerformClick()
+                                                                                   End Sub)
+                                      DoubleClickCell(f, 8)
+                                      until = DateTime.Now.AddSeconds(1)
+                                  End Sub, Function() DateTime.Now > until AndAlso Cell(f, "ColumnSetpt", "A") = "25.00"),
+                            Stage(Sub()
                                       UiThread.WhenShown(Of FlowViewer.frmGasSelect)(Sub(d)
                                                                                         d.cmbSelectGasCategory.SelectedIndex = 0
                                                                                         d.cmbSelectGas.SelectedItem = "He"
@@ -119,7 +130,16 @@ Public Class UserTests
                                                                                     End Sub)
                                       DoubleClickCell(f, 3)
                                   End Sub, Function() Sent(t, "A$$7") AndAlso Cell(f, "ColumnGas", "A") = "He"),
+                            Stage(Sub()
+                                      UiThread.WhenShown(Of FlowViewer.frmGasSelect)(Sub(d)
+                                                                                        d.cmbSelectGasCategory.SelectedIndex = 0
+                                                                                        d.cmbSelectGas.SelectedItem = "C-75"
+                                                                                        d.btnSetptWrite.PerformClick()
+                                                                                    End Sub)
+                                      DoubleClickCell(f, 3)
+                                  End Sub, Function() Sent(t, "A$$24") AndAlso Cell(f, "ColumnGas", "A") = "C-75"),
                             Stage(Sub() f.btnUserValveClose1.PerformClick(), Function() True))
+                         Assert.Equal(25D, shown)
                      End Sub)
     End Sub
 
