@@ -509,10 +509,10 @@ Partial Public Class frmMain
             'ID順データ設定
             Dim strLineArry() As String
             Dim intIndex As Integer
-            Dim intRowMAX As Integer = MAX_DEVICE
+            Dim intRowMAX As Integer = strBufArray.Length - 1
             ' When the file holds at least MAX_DEVICE lines, the loop stops at MAX_DEVICE_INDEX,
-            ' giving one pass per grid row.
-            If intRowMAX <= strBufArray.Length Then
+            ' giving one pass per grid row; a shorter file sets only the rows it holds.
+            If MAX_DEVICE <= strBufArray.Length Then
                 intRowMAX = MAX_DEVICE_INDEX
             End If
             For intIndex = 0 To intRowMAX
