@@ -5,7 +5,7 @@ Partial Public Class frmMain
     ''' <summary>
     ''' Parses one reply into its grid row and mirrors that row into every user panel showing the
     ''' unit and into the calibration labels for A, B and C. Returns the row, or -1 when the reply
-    ''' is not for _unitId or, for mass models, has fewer than five fields.
+    ''' is not for _unitId or has fewer than five fields (mass models) or four (volume models).
     ''' </summary>
     Private Function DisplayData(_recv As String, _unitId As String, _type As String) As Integer
         Dim strDev As Integer
@@ -166,9 +166,8 @@ Partial Public Class frmMain
         strDiv = strRecv.Split(" "c)
 
         ' Volume replies carry no mass field, so fields 1 to 3 are pressure, temperature and
-        ' volume. At least four fields must be present, since only the optional fields are
-        ' length-checked.
-        If _unitId = strDiv(0) Then
+        ' volume. A reply with fewer than four fields is not shown.
+        If _unitId = strDiv(0) AndAlso 4 <= strDiv.Length Then
             strUnitID = strDiv(0)
             iIdx = CInt(mHTIndexID(strUnitID))
 
@@ -198,7 +197,8 @@ Partial Public Class frmMain
             iIdx = -1
         End If
 
-        _total = CDbl(strTotal)
+        ' A missing or non-numeric total is reported as 0.
+        If IsNumeric(strTotal) Then _total = CDbl(strTotal) Else _total = 0.0
 
         Return iIdx
     End Function
