@@ -394,7 +394,7 @@ Public Class clsGraphic
                             End If
                             ' 最新の値をグラフ右側に表示する
                             If j = drawDataEndIdx Then
-                                mx = j
+                                mx = cx
                                 If (drawWidth - 35) < mx Then mx = drawWidth - 35
                                 ' Shows the raw reading of the newer sample, before the scale
                                 ' offset.
@@ -452,7 +452,7 @@ Public Class clsGraphic
             Else
                 If baseIndex < drawWidth Then
                     str_idx = 0
-                    spl_idx = baseIndex - 2 - ofst
+                    spl_idx = baseIndex - 1
                 Else
                     ' A negative offset follows the newest data. Example: 500 stored, width 300
                     ' gives start 200 and count 298, so indices 200 to 499 are read.
