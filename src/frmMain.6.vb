@@ -109,7 +109,7 @@ Partial Public Class frmMain
 	''' </summary>
 	Private Sub EnableGraphScrollBar(ByVal _state As Boolean)
 		hscGraph.Enabled = _state
-		If (hscGraph.Enabled = True) Then
+		If (hscGraph.Enabled = True AndAlso 0 <= cmbDeviceName.SelectedIndex) Then
 			'スクロールバーをONにする
 			hscGraph.Maximum = mGraphic(CInt(mHTIndexID(mLogDevicesA(cmbDeviceName.SelectedIndex)))).StoreIndex
 		End If
@@ -182,7 +182,10 @@ Partial Public Class frmMain
 		' 400x300 at zoom 1.5 is drawn as 600x450.
 		gpx.DrawImage(_img, 0.0F, 0.0F, _img.Width * zoomRatio, _img.Height * zoomRatio)
 		gpx.Dispose()
+		' The image shown before is released once the new one replaces it.
+		Dim oldImage As Image = picGraph.Image
 		picGraph.Image = bmp
+		If oldImage IsNot Nothing Then oldImage.Dispose()
 	End Sub
 
 	''' <summary>
