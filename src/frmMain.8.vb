@@ -158,7 +158,7 @@ Partial Public Class frmMain
     Private Sub Get_Cali_APSens(ByVal _id As String)
         Dim reply As String = ""
         Dim val As Integer
-        Read_RegN(_id, 8, val, reply)
+        Read_RegN(_id, 33, val, reply)
         dispHistry(reply)
         nudCaliReg33A.Value = val
     End Sub

@@ -35,7 +35,7 @@ Partial Public Class frmMain
         If Read_RegN(_id, 45, _code, _reply) Then
             ' Each field is masked in place and not shifted down, so callers must compare against
             ' bit values at their register positions.
-            _press = _code And REQRS_CALI_RESET
+            _press = _code And 15
             _temp = _code And 48
             _volume = _code And 3904
             _mass = _code And 61568
@@ -308,6 +308,7 @@ Partial Public Class frmMain
                 End If
             End If
         Catch ex As Exception
+            ShowWarningMessage(ex, Me.Name, "btnDiagCommand_Click")
         End Try
     End Sub
 
@@ -472,7 +473,7 @@ Partial Public Class frmMain
         End If
 
         'Calcrate New Gain. 
-        If 0 < _actualFlow AndAlso 0 < _dispFlow AndAlso 0 < _currGain Then
+        If 0 < _actualFlow AndAlso 0 < _dispFlow AndAlso 0 <= _currGain Then
             Dim _newGain2 As Double
 
             ' This is the gain correction. Example: with current gain 0, actual 105 and displayed
@@ -542,7 +543,7 @@ Partial Public Class frmMain
 
     '直線性の補正値上書き
     Private Sub btnCaliW43A_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvCaliRegister.Click
-        ' This runs on a click on dgvCaliRegister, not on a button.
+        ' dgvCaliRegister is the Write button of the linearity group.
         mCmdRequest(REQRS_CALI_LINEARITY).id = "A"
         mCmdRequest(REQRS_CALI_LINEARITY).val = CStr(nudCaliLinearGainA.Value)
     End Sub

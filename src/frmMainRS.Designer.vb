@@ -210,7 +210,7 @@ Partial Class frmMain
         Me.btnUserValveClose1.UseVisualStyleBackColor = True
         Me.nudUserSetpt1.DecimalPlaces = 2
         Me.nudUserSetpt1.Font = New System.Drawing.Font("MS UI Gothic", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.nudUserSetpt1.Increment = New Decimal(New Integer() {1, 0, 0, 262144})
+        Me.nudUserSetpt1.Increment = New Decimal(New Integer() {1, 0, 0, 65536})
         Me.nudUserSetpt1.Location = New System.Drawing.Point(330, 234)
         Me.nudUserSetpt1.Maximum = New Decimal(New Integer() {99999, 0, 0, 65536})
         Me.nudUserSetpt1.Name = "nudUserSetpt1"
