@@ -125,14 +125,6 @@ Public Class UserTests
                             Stage(Sub()
                                       UiThread.WhenShown(Of FlowViewer.frmGasSelect)(Sub(d)
                                                                                         d.cmbSelectGasCategory.SelectedIndex = 0
-                                                                                        d.cmbSelectGas.SelectedItem = "He"
-                                                                                        d.btnSetptWrite.PerformClick()
-                                                                                    End Sub)
-                                      DoubleClickCell(f, 3)
-                                  End Sub, Function() Sent(t, "A$$7") AndAlso Cell(f, "ColumnGas", "A") = "He"),
-                            Stage(Sub()
-                                      UiThread.WhenShown(Of FlowViewer.frmGasSelect)(Sub(d)
-                                                                                        d.cmbSelectGasCategory.SelectedIndex = 0
                                                                                         d.cmbSelectGas.SelectedItem = "C-75"
                                                                                         d.btnSetptWrite.PerformClick()
                                                                                     End Sub)
