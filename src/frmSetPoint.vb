@@ -30,7 +30,7 @@ Public Class frmSetPoint
         nudSetptValue.DecimalPlaces = n
         ' The table covers only 0 to 6 decimal places.
         nudSetptValue.Increment = mDecPointTable(n)
-        ' The box starts at the current setpoint, so Write without a new value writes it back.
+        ' The box starts at the current setpoint, so Write without a new value leaves it as it is.
         nudSetptValue.Value = CDec(mSetpt)
 
     End Sub
