@@ -1,6 +1,8 @@
 Partial Class frmMain
     Inherits System.Windows.Forms.Form
 
+#Region " Windows Form Designer generated code "
+
     'メモ: 以下のプロシージャは Windows フォーム デザイナーで必要です。
     'Windows フォーム デザイナーを使用して変更できます。  
     'コード エディターを使って変更しないでください。
@@ -1015,11 +1017,13 @@ Partial Class frmMain
         Me.nudPresL.ForeColor = System.Drawing.Color.DarkSeaGreen
         Me.nudPresL.Increment = New Decimal(New Integer() {10, 0, 0, 0})
         Me.nudPresL.Location = New System.Drawing.Point(8, 512)
-        InitializeComponentPart2()
-        InitializeComponentPart3()
-        InitializeComponentPart4()
-        InitializeComponentPart5()
-        InitializeComponentPart6()
+        InitializeGraphAndUserTab()
+        InitializeUserTab()
+        InitializeRegisterTab()
+        InitializeCalibrationTab()
+        InitializeStatusStrip()
     End Sub
+
+#End Region
 
 End Class

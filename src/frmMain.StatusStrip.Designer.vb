@@ -9,7 +9,7 @@ Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart6()
+    Private Sub InitializeStatusStrip()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmMain))
         Me.sstStatus.Location = New System.Drawing.Point(0, 670)
         Me.sstStatus.Name = "sstStatus"

@@ -5,7 +5,7 @@ Partial Class frmMain
     'Windows フォーム デザイナーを使用して変更できます。  
     'コード エディターを使って変更しないでください。
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart3()
+    Private Sub InitializeUserTab()
         Me.lblUserTotal2.Tag = "2"
         Me.lblUserTotal2.Text = "0.0000"
         Me.lblUserTotal2.TextAlign = System.Drawing.ContentAlignment.BottomRight

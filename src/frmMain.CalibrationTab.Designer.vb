@@ -5,7 +5,7 @@ Partial Class frmMain
     'Windows フォーム デザイナーを使用して変更できます。  
     'コード エディターを使って変更しないでください。
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart5()
+    Private Sub InitializeCalibrationTab()
         Me.btnCaliFlowOVA.Location = New System.Drawing.Point(154, 47)
         Me.btnCaliFlowOVA.Name = "btnCaliFlowOVA"
         Me.btnCaliFlowOVA.Size = New System.Drawing.Size(64, REQRS_CALI_RD_LINEARITY)
