@@ -8,7 +8,7 @@ Partial Class frmMain
     Private Sub InitializeCalibrationTab()
         Me.btnCaliFlowOVA.Location = New System.Drawing.Point(154, 47)
         Me.btnCaliFlowOVA.Name = "btnCaliFlowOVA"
-        Me.btnCaliFlowOVA.Size = New System.Drawing.Size(64, REQRS_CALI_RD_LINEARITY)
+        Me.btnCaliFlowOVA.Size = New System.Drawing.Size(64, 23)
         Me.btnCaliFlowOVA.TabIndex = 518
         Me.btnCaliFlowOVA.Text = "102.4%"
         Me.btnCaliFlowOVA.UseVisualStyleBackColor = True
@@ -17,7 +17,7 @@ Partial Class frmMain
         '
         Me.btnCaliFlow25A.Location = New System.Drawing.Point(84, 18)
         Me.btnCaliFlow25A.Name = "btnCaliFlow25A"
-        Me.btnCaliFlow25A.Size = New System.Drawing.Size(64, REQRS_CALI_RD_LINEARITY)
+        Me.btnCaliFlow25A.Size = New System.Drawing.Size(64, 23)
         Me.btnCaliFlow25A.TabIndex = 514
         Me.btnCaliFlow25A.Text = "25%"
         Me.btnCaliFlow25A.UseVisualStyleBackColor = True
@@ -26,7 +26,7 @@ Partial Class frmMain
         '
         Me.btnCaliFlowFSA.Location = New System.Drawing.Point(84, 47)
         Me.btnCaliFlowFSA.Name = "btnCaliFlowFSA"
-        Me.btnCaliFlowFSA.Size = New System.Drawing.Size(64, REQRS_CALI_RD_LINEARITY)
+        Me.btnCaliFlowFSA.Size = New System.Drawing.Size(64, 23)
         Me.btnCaliFlowFSA.TabIndex = 517
         Me.btnCaliFlowFSA.Text = "100%"
         Me.btnCaliFlowFSA.UseVisualStyleBackColor = True
@@ -35,16 +35,16 @@ Partial Class frmMain
         '
         Me.btnCaliFlow50A.Location = New System.Drawing.Point(154, 18)
         Me.btnCaliFlow50A.Name = "btnCaliFlow50A"
-        Me.btnCaliFlow50A.Size = New System.Drawing.Size(64, REQRS_CALI_RD_LINEARITY)
+        Me.btnCaliFlow50A.Size = New System.Drawing.Size(64, 23)
         Me.btnCaliFlow50A.TabIndex = 515
         Me.btnCaliFlow50A.Text = "50%"
         Me.btnCaliFlow50A.UseVisualStyleBackColor = True
         '
         'btnCaliFlow75A
         '
-        Me.btnCaliFlow75A.Location = New System.Drawing.Point(REQRS_CALI_TARE, 47)
+        Me.btnCaliFlow75A.Location = New System.Drawing.Point(14, 47)
         Me.btnCaliFlow75A.Name = "btnCaliFlow75A"
-        Me.btnCaliFlow75A.Size = New System.Drawing.Size(64, REQRS_CALI_RD_LINEARITY)
+        Me.btnCaliFlow75A.Size = New System.Drawing.Size(64, 23)
         Me.btnCaliFlow75A.TabIndex = 516
         Me.btnCaliFlow75A.Text = "75%"
         Me.btnCaliFlow75A.UseVisualStyleBackColor = True
@@ -53,7 +53,7 @@ Partial Class frmMain
         '
         Me.btnCaliStart.Location = New System.Drawing.Point(8, 550)
         Me.btnCaliStart.Name = "btnCaliStart"
-        Me.btnCaliStart.Size = New System.Drawing.Size(80, MAX_DEVICE)
+        Me.btnCaliStart.Size = New System.Drawing.Size(80, 26)
         Me.btnCaliStart.TabIndex = 507
         Me.btnCaliStart.Text = "Cal.Start"
         Me.btnCaliStart.UseVisualStyleBackColor = True
@@ -76,7 +76,7 @@ Partial Class frmMain
         Me.GroupBox8.Location = New System.Drawing.Point(8, 180)
         Me.GroupBox8.Name = "GroupBox8"
         Me.GroupBox8.Size = New System.Drawing.Size(220, 222)
-        Me.GroupBox8.TabIndex = REQRS_CALI_RESET
+        Me.GroupBox8.TabIndex = 15
         Me.GroupBox8.TabStop = False
         Me.GroupBox8.Text = "Calibrator Set Point"
         '
@@ -84,7 +84,7 @@ Partial Class frmMain
         '
         Me.txtCaliFlowNC.Location = New System.Drawing.Point(6, 158)
         Me.txtCaliFlowNC.Name = "txtCaliFlowNC"
-        Me.txtCaliFlowNC.Size = New System.Drawing.Size(64, REQRS_CALI_PRESSOFST)
+        Me.txtCaliFlowNC.Size = New System.Drawing.Size(64, 19)
         Me.txtCaliFlowNC.TabIndex = 504
         Me.txtCaliFlowNC.Text = "0"
         Me.txtCaliFlowNC.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
@@ -94,7 +94,7 @@ Partial Class frmMain
         Me.lblCaliFlowFSC.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.lblCaliFlowFSC.Location = New System.Drawing.Point(6, 130)
         Me.lblCaliFlowFSC.Name = "lblCaliFlowFSC"
-        Me.lblCaliFlowFSC.Size = New System.Drawing.Size(64, REQRS_CALI_RD_APSENS)
+        Me.lblCaliFlowFSC.Size = New System.Drawing.Size(64, 21)
         Me.lblCaliFlowFSC.TabIndex = 18
         Me.lblCaliFlowFSC.Text = "100"
         Me.lblCaliFlowFSC.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -104,7 +104,7 @@ Partial Class frmMain
         Me.lblCaliFlow75C.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.lblCaliFlow75C.Location = New System.Drawing.Point(6, 102)
         Me.lblCaliFlow75C.Name = "lblCaliFlow75C"
-        Me.lblCaliFlow75C.Size = New System.Drawing.Size(64, REQRS_CALI_RD_APSENS)
+        Me.lblCaliFlow75C.Size = New System.Drawing.Size(64, 21)
         Me.lblCaliFlow75C.TabIndex = 18
         Me.lblCaliFlow75C.Text = "75"
         Me.lblCaliFlow75C.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -114,7 +114,7 @@ Partial Class frmMain
         Me.lblCaliFlow50C.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.lblCaliFlow50C.Location = New System.Drawing.Point(6, 74)
         Me.lblCaliFlow50C.Name = "lblCaliFlow50C"
-        Me.lblCaliFlow50C.Size = New System.Drawing.Size(64, REQRS_CALI_RD_APSENS)
+        Me.lblCaliFlow50C.Size = New System.Drawing.Size(64, 21)
         Me.lblCaliFlow50C.TabIndex = 18
         Me.lblCaliFlow50C.Text = "50"
         Me.lblCaliFlow50C.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -124,7 +124,7 @@ Partial Class frmMain
         Me.lblCaliFlow12C.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.lblCaliFlow12C.Location = New System.Drawing.Point(6, 18)
         Me.lblCaliFlow12C.Name = "lblCaliFlow12C"
-        Me.lblCaliFlow12C.Size = New System.Drawing.Size(64, REQRS_CALI_RD_APSENS)
+        Me.lblCaliFlow12C.Size = New System.Drawing.Size(64, 21)
         Me.lblCaliFlow12C.TabIndex = 18
         Me.lblCaliFlow12C.Text = "12.5"
         Me.lblCaliFlow12C.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -134,7 +134,7 @@ Partial Class frmMain
         Me.lblCaliFlow25C.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.lblCaliFlow25C.Location = New System.Drawing.Point(6, 46)
         Me.lblCaliFlow25C.Name = "lblCaliFlow25C"
-        Me.lblCaliFlow25C.Size = New System.Drawing.Size(64, REQRS_CALI_RD_APSENS)
+        Me.lblCaliFlow25C.Size = New System.Drawing.Size(64, 21)
         Me.lblCaliFlow25C.TabIndex = 18
         Me.lblCaliFlow25C.Text = "25"
         Me.lblCaliFlow25C.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -143,7 +143,7 @@ Partial Class frmMain
         '
         Me.btnCaliFlowFSC.Location = New System.Drawing.Point(76, 130)
         Me.btnCaliFlowFSC.Name = "btnCaliFlowFSC"
-        Me.btnCaliFlowFSC.Size = New System.Drawing.Size(64, REQRS_CALI_RD_LINEARITY)
+        Me.btnCaliFlowFSC.Size = New System.Drawing.Size(64, 23)
         Me.btnCaliFlowFSC.TabIndex = 503
         Me.btnCaliFlowFSC.Text = "100%"
         Me.btnCaliFlowFSC.UseVisualStyleBackColor = True
@@ -152,7 +152,7 @@ Partial Class frmMain
         '
         Me.btnCaliFlow75C.Location = New System.Drawing.Point(76, 102)
         Me.btnCaliFlow75C.Name = "btnCaliFlow75C"
-        Me.btnCaliFlow75C.Size = New System.Drawing.Size(64, REQRS_CALI_RD_LINEARITY)
+        Me.btnCaliFlow75C.Size = New System.Drawing.Size(64, 23)
         Me.btnCaliFlow75C.TabIndex = 502
         Me.btnCaliFlow75C.Text = "75%"
         Me.btnCaliFlow75C.UseVisualStyleBackColor = True
@@ -161,7 +161,7 @@ Partial Class frmMain
         '
         Me.btnCaliFlowNC.Location = New System.Drawing.Point(76, 158)
         Me.btnCaliFlowNC.Name = "btnCaliFlowNC"
-        Me.btnCaliFlowNC.Size = New System.Drawing.Size(64, REQRS_CALI_RD_LINEARITY)
+        Me.btnCaliFlowNC.Size = New System.Drawing.Size(64, 23)
         Me.btnCaliFlowNC.TabIndex = 505
         Me.btnCaliFlowNC.Text = "SetPt"
         Me.btnCaliFlowNC.UseVisualStyleBackColor = True
@@ -170,7 +170,7 @@ Partial Class frmMain
         '
         Me.btnCaliFlow50C.Location = New System.Drawing.Point(76, 74)
         Me.btnCaliFlow50C.Name = "btnCaliFlow50C"
-        Me.btnCaliFlow50C.Size = New System.Drawing.Size(64, REQRS_CALI_RD_LINEARITY)
+        Me.btnCaliFlow50C.Size = New System.Drawing.Size(64, 23)
         Me.btnCaliFlow50C.TabIndex = 501
         Me.btnCaliFlow50C.Text = "50%"
         Me.btnCaliFlow50C.UseVisualStyleBackColor = True
@@ -179,7 +179,7 @@ Partial Class frmMain
         '
         Me.btnCaliFlow12C.Location = New System.Drawing.Point(76, 18)
         Me.btnCaliFlow12C.Name = "btnCaliFlow12C"
-        Me.btnCaliFlow12C.Size = New System.Drawing.Size(64, REQRS_CALI_RD_LINEARITY)
+        Me.btnCaliFlow12C.Size = New System.Drawing.Size(64, 23)
         Me.btnCaliFlow12C.TabIndex = 500
         Me.btnCaliFlow12C.Text = "12.5%"
         Me.btnCaliFlow12C.UseVisualStyleBackColor = True
@@ -188,7 +188,7 @@ Partial Class frmMain
         '
         Me.btnCaliFlow25C.Location = New System.Drawing.Point(76, 46)
         Me.btnCaliFlow25C.Name = "btnCaliFlow25C"
-        Me.btnCaliFlow25C.Size = New System.Drawing.Size(64, REQRS_CALI_RD_LINEARITY)
+        Me.btnCaliFlow25C.Size = New System.Drawing.Size(64, 23)
         Me.btnCaliFlow25C.TabIndex = 500
         Me.btnCaliFlow25C.Text = "25%"
         Me.btnCaliFlow25C.UseVisualStyleBackColor = True
@@ -197,7 +197,7 @@ Partial Class frmMain
         '
         Me.btnCalFlow00C.Location = New System.Drawing.Point(146, 18)
         Me.btnCalFlow00C.Name = "btnCalFlow00C"
-        Me.btnCalFlow00C.Size = New System.Drawing.Size(64, REQRS_CALI_RD_LINEARITY)
+        Me.btnCalFlow00C.Size = New System.Drawing.Size(64, 23)
         Me.btnCalFlow00C.TabIndex = 506
         Me.btnCalFlow00C.Text = "0%"
         Me.btnCalFlow00C.UseVisualStyleBackColor = True
@@ -208,7 +208,7 @@ Partial Class frmMain
         Me.GroupBox7.Location = New System.Drawing.Point(234, 180)
         Me.GroupBox7.Name = "GroupBox7"
         Me.GroupBox7.Size = New System.Drawing.Size(220, 222)
-        Me.GroupBox7.TabIndex = REQRS_CALI_TARE
+        Me.GroupBox7.TabIndex = 14
         Me.GroupBox7.TabStop = False
         '
         'rtbCaliHistry
@@ -216,11 +216,11 @@ Partial Class frmMain
         Me.rtbCaliHistry.BackColor = System.Drawing.Color.White
         Me.rtbCaliHistry.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.rtbCaliHistry.ForeColor = System.Drawing.Color.Black
-        Me.rtbCaliHistry.Location = New System.Drawing.Point(6, REQRS_USER_COMMAND)
+        Me.rtbCaliHistry.Location = New System.Drawing.Point(6, 12)
         Me.rtbCaliHistry.Name = "rtbCaliHistry"
         Me.rtbCaliHistry.ReadOnly = True
         Me.rtbCaliHistry.ScrollBars = System.Windows.Forms.RichTextBoxScrollBars.ForcedVertical
-        Me.rtbCaliHistry.Size = New System.Drawing.Size(208, MAX_REGISTER)
+        Me.rtbCaliHistry.Size = New System.Drawing.Size(208, 204)
         Me.rtbCaliHistry.TabIndex = 509
         Me.rtbCaliHistry.Text = ""
         '
@@ -239,7 +239,7 @@ Partial Class frmMain
         Me.GroupBox4.Location = New System.Drawing.Point(234, 3)
         Me.GroupBox4.Name = "GroupBox4"
         Me.GroupBox4.Size = New System.Drawing.Size(220, 171)
-        Me.GroupBox4.TabIndex = REQRS_USER_COMMAND
+        Me.GroupBox4.TabIndex = 12
         Me.GroupBox4.TabStop = False
         Me.GroupBox4.Text = "Calibrator - B: Flow meter"
         '
@@ -248,7 +248,7 @@ Partial Class frmMain
         Me.lblCaliGasB.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lblCaliGasB.Location = New System.Drawing.Point(153, 73)
         Me.lblCaliGasB.Name = "lblCaliGasB"
-        Me.lblCaliGasB.Size = New System.Drawing.Size(57, REQRS_CALI_PRESSOFST)
+        Me.lblCaliGasB.Size = New System.Drawing.Size(57, 19)
         Me.lblCaliGasB.TabIndex = 18
         Me.lblCaliGasB.Text = "gas"
         '
@@ -257,8 +257,8 @@ Partial Class frmMain
         Me.lblCaliFSB.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.lblCaliFSB.Location = New System.Drawing.Point(156, 144)
         Me.lblCaliFSB.Name = "lblCaliFSB"
-        Me.lblCaliFSB.Size = New System.Drawing.Size(58, REQRS_CALI_RD_APSENS)
-        Me.lblCaliFSB.TabIndex = REQRS_CALI_PRESSOFST
+        Me.lblCaliFSB.Size = New System.Drawing.Size(58, 21)
+        Me.lblCaliFSB.TabIndex = 19
         Me.lblCaliFSB.Text = "0"
         Me.lblCaliFSB.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
@@ -267,18 +267,18 @@ Partial Class frmMain
         Me.lblCaliVolumeB.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lblCaliVolumeB.Location = New System.Drawing.Point(5, 127)
         Me.lblCaliVolumeB.Name = "lblCaliVolumeB"
-        Me.lblCaliVolumeB.Size = New System.Drawing.Size(57, REQRS_CALI_PRESSOFST)
-        Me.lblCaliVolumeB.TabIndex = REQRS_CALI_TARE
+        Me.lblCaliVolumeB.Size = New System.Drawing.Size(57, 19)
+        Me.lblCaliVolumeB.TabIndex = 14
         Me.lblCaliVolumeB.Text = "0.0000"
         Me.lblCaliVolumeB.TextAlign = System.Drawing.ContentAlignment.BottomCenter
         '
         'lblCaliTempUnitB
         '
         Me.lblCaliTempUnitB.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lblCaliTempUnitB.Location = New System.Drawing.Point(80, REQRS_CALI_RESET)
+        Me.lblCaliTempUnitB.Location = New System.Drawing.Point(80, 15)
         Me.lblCaliTempUnitB.Name = "lblCaliTempUnitB"
-        Me.lblCaliTempUnitB.Size = New System.Drawing.Size(57, REQRS_CALI_PRESSOFST)
-        Me.lblCaliTempUnitB.TabIndex = REQRS_CALI_TARE
+        Me.lblCaliTempUnitB.Size = New System.Drawing.Size(57, 19)
+        Me.lblCaliTempUnitB.TabIndex = 14
         Me.lblCaliTempUnitB.Text = "℃"
         Me.lblCaliTempUnitB.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
@@ -287,8 +287,8 @@ Partial Class frmMain
         Me.lblCaliPressB.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lblCaliPressB.Location = New System.Drawing.Point(6, 34)
         Me.lblCaliPressB.Name = "lblCaliPressB"
-        Me.lblCaliPressB.Size = New System.Drawing.Size(57, REQRS_CALI_PRESSOFST)
-        Me.lblCaliPressB.TabIndex = REQRS_CALI_TARE
+        Me.lblCaliPressB.Size = New System.Drawing.Size(57, 19)
+        Me.lblCaliPressB.TabIndex = 14
         Me.lblCaliPressB.Text = "0.0000"
         Me.lblCaliPressB.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
@@ -298,7 +298,7 @@ Partial Class frmMain
         Me.lblCaliMassB.Location = New System.Drawing.Point(55, 67)
         Me.lblCaliMassB.Name = "lblCaliMassB"
         Me.lblCaliMassB.Size = New System.Drawing.Size(95, 30)
-        Me.lblCaliMassB.TabIndex = REQRS_CALI_TARE
+        Me.lblCaliMassB.TabIndex = 14
         Me.lblCaliMassB.Text = "0.0000"
         Me.lblCaliMassB.TextAlign = System.Drawing.ContentAlignment.BottomCenter
         '
@@ -307,8 +307,8 @@ Partial Class frmMain
         Me.lblCaliMassUnitB.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lblCaliMassUnitB.Location = New System.Drawing.Point(59, 97)
         Me.lblCaliMassUnitB.Name = "lblCaliMassUnitB"
-        Me.lblCaliMassUnitB.Size = New System.Drawing.Size(91, REQRS_CALI_PRESSOFST)
-        Me.lblCaliMassUnitB.TabIndex = REQRS_CALI_TARE
+        Me.lblCaliMassUnitB.Size = New System.Drawing.Size(91, 19)
+        Me.lblCaliMassUnitB.TabIndex = 14
         Me.lblCaliMassUnitB.Text = "Mass"
         Me.lblCaliMassUnitB.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
@@ -317,18 +317,18 @@ Partial Class frmMain
         Me.lblCaliVolumeUnitB.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lblCaliVolumeUnitB.Location = New System.Drawing.Point(5, 146)
         Me.lblCaliVolumeUnitB.Name = "lblCaliVolumeUnitB"
-        Me.lblCaliVolumeUnitB.Size = New System.Drawing.Size(58, REQRS_CALI_PRESSOFST)
-        Me.lblCaliVolumeUnitB.TabIndex = REQRS_CALI_TARE
+        Me.lblCaliVolumeUnitB.Size = New System.Drawing.Size(58, 19)
+        Me.lblCaliVolumeUnitB.TabIndex = 14
         Me.lblCaliVolumeUnitB.Text = "Volume"
         Me.lblCaliVolumeUnitB.TextAlign = System.Drawing.ContentAlignment.BottomCenter
         '
         'lblCaliPressUnitB
         '
         Me.lblCaliPressUnitB.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lblCaliPressUnitB.Location = New System.Drawing.Point(6, REQRS_CALI_RESET)
+        Me.lblCaliPressUnitB.Location = New System.Drawing.Point(6, 15)
         Me.lblCaliPressUnitB.Name = "lblCaliPressUnitB"
-        Me.lblCaliPressUnitB.Size = New System.Drawing.Size(57, REQRS_CALI_PRESSOFST)
-        Me.lblCaliPressUnitB.TabIndex = REQRS_CALI_TARE
+        Me.lblCaliPressUnitB.Size = New System.Drawing.Size(57, 19)
+        Me.lblCaliPressUnitB.TabIndex = 14
         Me.lblCaliPressUnitB.Text = "PSIA"
         Me.lblCaliPressUnitB.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
@@ -337,8 +337,8 @@ Partial Class frmMain
         Me.lblCaliTempB.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lblCaliTempB.Location = New System.Drawing.Point(80, 34)
         Me.lblCaliTempB.Name = "lblCaliTempB"
-        Me.lblCaliTempB.Size = New System.Drawing.Size(57, REQRS_CALI_PRESSOFST)
-        Me.lblCaliTempB.TabIndex = REQRS_CALI_TARE
+        Me.lblCaliTempB.Size = New System.Drawing.Size(57, 19)
+        Me.lblCaliTempB.TabIndex = 14
         Me.lblCaliTempB.Text = "0.0000"
         Me.lblCaliTempB.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
@@ -359,7 +359,7 @@ Partial Class frmMain
         Me.GroupBox3.Location = New System.Drawing.Point(8, 3)
         Me.GroupBox3.Name = "GroupBox3"
         Me.GroupBox3.Size = New System.Drawing.Size(220, 171)
-        Me.GroupBox3.TabIndex = REQRS_USER_COMMAND
+        Me.GroupBox3.TabIndex = 12
         Me.GroupBox3.TabStop = False
         Me.GroupBox3.Text = "Calibrator - C: Flow controller"
         '
@@ -368,8 +368,8 @@ Partial Class frmMain
         Me.lblCaliGasC.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lblCaliGasC.Location = New System.Drawing.Point(153, 73)
         Me.lblCaliGasC.Name = "lblCaliGasC"
-        Me.lblCaliGasC.Size = New System.Drawing.Size(57, REQRS_CALI_PRESSOFST)
-        Me.lblCaliGasC.TabIndex = REQRS_CALI_LINEARITY
+        Me.lblCaliGasC.Size = New System.Drawing.Size(57, 19)
+        Me.lblCaliGasC.TabIndex = 17
         Me.lblCaliGasC.Text = "gas"
         '
         'lblCaliFSC
@@ -377,7 +377,7 @@ Partial Class frmMain
         Me.lblCaliFSC.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.lblCaliFSC.Location = New System.Drawing.Point(156, 144)
         Me.lblCaliFSC.Name = "lblCaliFSC"
-        Me.lblCaliFSC.Size = New System.Drawing.Size(58, REQRS_CALI_RD_APSENS)
+        Me.lblCaliFSC.Size = New System.Drawing.Size(58, 21)
         Me.lblCaliFSC.TabIndex = 18
         Me.lblCaliFSC.Text = "0"
         Me.lblCaliFSC.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -387,18 +387,18 @@ Partial Class frmMain
         Me.lblCaliVolumeC.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lblCaliVolumeC.Location = New System.Drawing.Point(5, 127)
         Me.lblCaliVolumeC.Name = "lblCaliVolumeC"
-        Me.lblCaliVolumeC.Size = New System.Drawing.Size(57, REQRS_CALI_PRESSOFST)
-        Me.lblCaliVolumeC.TabIndex = REQRS_CALI_TARE
+        Me.lblCaliVolumeC.Size = New System.Drawing.Size(57, 19)
+        Me.lblCaliVolumeC.TabIndex = 14
         Me.lblCaliVolumeC.Text = "0.0000"
         Me.lblCaliVolumeC.TextAlign = System.Drawing.ContentAlignment.BottomCenter
         '
         'lblCaliTempUnitC
         '
         Me.lblCaliTempUnitC.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lblCaliTempUnitC.Location = New System.Drawing.Point(80, REQRS_CALI_RESET)
+        Me.lblCaliTempUnitC.Location = New System.Drawing.Point(80, 15)
         Me.lblCaliTempUnitC.Name = "lblCaliTempUnitC"
-        Me.lblCaliTempUnitC.Size = New System.Drawing.Size(57, REQRS_CALI_PRESSOFST)
-        Me.lblCaliTempUnitC.TabIndex = REQRS_CALI_TARE
+        Me.lblCaliTempUnitC.Size = New System.Drawing.Size(57, 19)
+        Me.lblCaliTempUnitC.TabIndex = 14
         Me.lblCaliTempUnitC.Text = "℃"
         Me.lblCaliTempUnitC.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
@@ -407,18 +407,18 @@ Partial Class frmMain
         Me.lblCaliPressC.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lblCaliPressC.Location = New System.Drawing.Point(6, 34)
         Me.lblCaliPressC.Name = "lblCaliPressC"
-        Me.lblCaliPressC.Size = New System.Drawing.Size(57, REQRS_CALI_PRESSOFST)
-        Me.lblCaliPressC.TabIndex = REQRS_CALI_TARE
+        Me.lblCaliPressC.Size = New System.Drawing.Size(57, 19)
+        Me.lblCaliPressC.TabIndex = 14
         Me.lblCaliPressC.Text = "0.0000"
         Me.lblCaliPressC.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
         'lblCaliSetptUnitC
         '
         Me.lblCaliSetptUnitC.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lblCaliSetptUnitC.Location = New System.Drawing.Point(153, REQRS_CALI_RESET)
+        Me.lblCaliSetptUnitC.Location = New System.Drawing.Point(153, 15)
         Me.lblCaliSetptUnitC.Name = "lblCaliSetptUnitC"
-        Me.lblCaliSetptUnitC.Size = New System.Drawing.Size(57, REQRS_CALI_PRESSOFST)
-        Me.lblCaliSetptUnitC.TabIndex = REQRS_CALI_TARE
+        Me.lblCaliSetptUnitC.Size = New System.Drawing.Size(57, 19)
+        Me.lblCaliSetptUnitC.TabIndex = 14
         Me.lblCaliSetptUnitC.Text = "Setpt"
         Me.lblCaliSetptUnitC.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
@@ -428,7 +428,7 @@ Partial Class frmMain
         Me.lblCaliMassC.Location = New System.Drawing.Point(55, 67)
         Me.lblCaliMassC.Name = "lblCaliMassC"
         Me.lblCaliMassC.Size = New System.Drawing.Size(95, 30)
-        Me.lblCaliMassC.TabIndex = REQRS_CALI_TARE
+        Me.lblCaliMassC.TabIndex = 14
         Me.lblCaliMassC.Text = "0.0000"
         Me.lblCaliMassC.TextAlign = System.Drawing.ContentAlignment.BottomCenter
         '
@@ -437,8 +437,8 @@ Partial Class frmMain
         Me.lblCaliMassUnitC.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lblCaliMassUnitC.Location = New System.Drawing.Point(59, 97)
         Me.lblCaliMassUnitC.Name = "lblCaliMassUnitC"
-        Me.lblCaliMassUnitC.Size = New System.Drawing.Size(91, REQRS_CALI_PRESSOFST)
-        Me.lblCaliMassUnitC.TabIndex = REQRS_CALI_TARE
+        Me.lblCaliMassUnitC.Size = New System.Drawing.Size(91, 19)
+        Me.lblCaliMassUnitC.TabIndex = 14
         Me.lblCaliMassUnitC.Text = "Mass"
         Me.lblCaliMassUnitC.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
@@ -447,18 +447,18 @@ Partial Class frmMain
         Me.lblCaliVolumeUnitC.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lblCaliVolumeUnitC.Location = New System.Drawing.Point(5, 146)
         Me.lblCaliVolumeUnitC.Name = "lblCaliVolumeUnitC"
-        Me.lblCaliVolumeUnitC.Size = New System.Drawing.Size(58, REQRS_CALI_PRESSOFST)
-        Me.lblCaliVolumeUnitC.TabIndex = REQRS_CALI_TARE
+        Me.lblCaliVolumeUnitC.Size = New System.Drawing.Size(58, 19)
+        Me.lblCaliVolumeUnitC.TabIndex = 14
         Me.lblCaliVolumeUnitC.Text = "Volume"
         Me.lblCaliVolumeUnitC.TextAlign = System.Drawing.ContentAlignment.BottomCenter
         '
         'lblCaliPressUnitC
         '
         Me.lblCaliPressUnitC.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.lblCaliPressUnitC.Location = New System.Drawing.Point(6, REQRS_CALI_RESET)
+        Me.lblCaliPressUnitC.Location = New System.Drawing.Point(6, 15)
         Me.lblCaliPressUnitC.Name = "lblCaliPressUnitC"
-        Me.lblCaliPressUnitC.Size = New System.Drawing.Size(57, REQRS_CALI_PRESSOFST)
-        Me.lblCaliPressUnitC.TabIndex = REQRS_CALI_TARE
+        Me.lblCaliPressUnitC.Size = New System.Drawing.Size(57, 19)
+        Me.lblCaliPressUnitC.TabIndex = 14
         Me.lblCaliPressUnitC.Text = "PSIA"
         Me.lblCaliPressUnitC.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
@@ -467,8 +467,8 @@ Partial Class frmMain
         Me.lblCaliSetptC.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lblCaliSetptC.Location = New System.Drawing.Point(153, 34)
         Me.lblCaliSetptC.Name = "lblCaliSetptC"
-        Me.lblCaliSetptC.Size = New System.Drawing.Size(57, REQRS_CALI_PRESSOFST)
-        Me.lblCaliSetptC.TabIndex = REQRS_CALI_TARE
+        Me.lblCaliSetptC.Size = New System.Drawing.Size(57, 19)
+        Me.lblCaliSetptC.TabIndex = 14
         Me.lblCaliSetptC.Text = "0.0000"
         Me.lblCaliSetptC.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
@@ -477,8 +477,8 @@ Partial Class frmMain
         Me.lblCaliTempC.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lblCaliTempC.Location = New System.Drawing.Point(80, 34)
         Me.lblCaliTempC.Name = "lblCaliTempC"
-        Me.lblCaliTempC.Size = New System.Drawing.Size(57, REQRS_CALI_PRESSOFST)
-        Me.lblCaliTempC.TabIndex = REQRS_CALI_TARE
+        Me.lblCaliTempC.Size = New System.Drawing.Size(57, 19)
+        Me.lblCaliTempC.TabIndex = 14
         Me.lblCaliTempC.Text = "0.0000"
         Me.lblCaliTempC.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
@@ -502,7 +502,7 @@ Partial Class frmMain
         Me.GroupBox1.Location = New System.Drawing.Point(460, 3)
         Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.Size = New System.Drawing.Size(234, 171)
-        Me.GroupBox1.TabIndex = REQRS_USER_COMMAND
+        Me.GroupBox1.TabIndex = 12
         Me.GroupBox1.TabStop = False
         Me.GroupBox1.Text = "Device - A"
         '
@@ -511,8 +511,8 @@ Partial Class frmMain
         Me.lblCaliGasA.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lblCaliGasA.Location = New System.Drawing.Point(171, 73)
         Me.lblCaliGasA.Name = "lblCaliGasA"
-        Me.lblCaliGasA.Size = New System.Drawing.Size(57, REQRS_CALI_PRESSOFST)
-        Me.lblCaliGasA.TabIndex = REQRS_CALI_PRESSOFST
+        Me.lblCaliGasA.Size = New System.Drawing.Size(57, 19)
+        Me.lblCaliGasA.TabIndex = 19
         Me.lblCaliGasA.Text = "gas"
         '
         'lblCaliFSA
@@ -520,8 +520,8 @@ Partial Class frmMain
         Me.lblCaliFSA.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.lblCaliFSA.Location = New System.Drawing.Point(170, 144)
         Me.lblCaliFSA.Name = "lblCaliFSA"
-        Me.lblCaliFSA.Size = New System.Drawing.Size(58, REQRS_CALI_RD_APSENS)
-        Me.lblCaliFSA.TabIndex = REQRS_CALI_PRESSOFST
+        Me.lblCaliFSA.Size = New System.Drawing.Size(58, 21)
+        Me.lblCaliFSA.TabIndex = 19
         Me.lblCaliFSA.Text = "0"
         Me.lblCaliFSA.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
@@ -531,8 +531,8 @@ Partial Class frmMain
         Me.lblCaliTotalA.ForeColor = System.Drawing.SystemColors.ControlText
         Me.lblCaliTotalA.Location = New System.Drawing.Point(89, 127)
         Me.lblCaliTotalA.Name = "lblCaliTotalA"
-        Me.lblCaliTotalA.Size = New System.Drawing.Size(57, REQRS_CALI_PRESSOFST)
-        Me.lblCaliTotalA.TabIndex = REQRS_CALI_TARE
+        Me.lblCaliTotalA.Size = New System.Drawing.Size(57, 19)
+        Me.lblCaliTotalA.TabIndex = 14
         Me.lblCaliTotalA.Text = "0.0000"
         Me.lblCaliTotalA.TextAlign = System.Drawing.ContentAlignment.BottomCenter
         '
@@ -542,8 +542,8 @@ Partial Class frmMain
         Me.lblCaliVolumeA.ForeColor = System.Drawing.SystemColors.ControlText
         Me.lblCaliVolumeA.Location = New System.Drawing.Point(5, 127)
         Me.lblCaliVolumeA.Name = "lblCaliVolumeA"
-        Me.lblCaliVolumeA.Size = New System.Drawing.Size(57, REQRS_CALI_PRESSOFST)
-        Me.lblCaliVolumeA.TabIndex = REQRS_CALI_TARE
+        Me.lblCaliVolumeA.Size = New System.Drawing.Size(57, 19)
+        Me.lblCaliVolumeA.TabIndex = 14
         Me.lblCaliVolumeA.Text = "0.0000"
         Me.lblCaliVolumeA.TextAlign = System.Drawing.ContentAlignment.BottomCenter
         '
@@ -551,10 +551,10 @@ Partial Class frmMain
         '
         Me.lblCaliTempUnitA.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lblCaliTempUnitA.ForeColor = System.Drawing.Color.Black
-        Me.lblCaliTempUnitA.Location = New System.Drawing.Point(89, REQRS_CALI_RESET)
+        Me.lblCaliTempUnitA.Location = New System.Drawing.Point(89, 15)
         Me.lblCaliTempUnitA.Name = "lblCaliTempUnitA"
-        Me.lblCaliTempUnitA.Size = New System.Drawing.Size(57, REQRS_CALI_PRESSOFST)
-        Me.lblCaliTempUnitA.TabIndex = REQRS_CALI_TARE
+        Me.lblCaliTempUnitA.Size = New System.Drawing.Size(57, 19)
+        Me.lblCaliTempUnitA.TabIndex = 14
         Me.lblCaliTempUnitA.Text = "℃"
         Me.lblCaliTempUnitA.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
@@ -562,7 +562,7 @@ Partial Class frmMain
         '
         Me.btnCaliTareA.Location = New System.Drawing.Point(174, 102)
         Me.btnCaliTareA.Name = "btnCaliTareA"
-        Me.btnCaliTareA.Size = New System.Drawing.Size(56, MAX_DEVICE)
+        Me.btnCaliTareA.Size = New System.Drawing.Size(56, 26)
         Me.btnCaliTareA.TabIndex = 512
         Me.btnCaliTareA.Text = "Tare"
         Me.btnCaliTareA.UseVisualStyleBackColor = True
@@ -573,8 +573,8 @@ Partial Class frmMain
         Me.lblCaliPressA.ForeColor = System.Drawing.SystemColors.ControlText
         Me.lblCaliPressA.Location = New System.Drawing.Point(6, 34)
         Me.lblCaliPressA.Name = "lblCaliPressA"
-        Me.lblCaliPressA.Size = New System.Drawing.Size(57, REQRS_CALI_PRESSOFST)
-        Me.lblCaliPressA.TabIndex = REQRS_CALI_TARE
+        Me.lblCaliPressA.Size = New System.Drawing.Size(57, 19)
+        Me.lblCaliPressA.TabIndex = 14
         Me.lblCaliPressA.Text = "0.0000"
         Me.lblCaliPressA.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
@@ -582,10 +582,10 @@ Partial Class frmMain
         '
         Me.lblCaliSetptUnitA.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lblCaliSetptUnitA.ForeColor = System.Drawing.Color.Black
-        Me.lblCaliSetptUnitA.Location = New System.Drawing.Point(171, REQRS_CALI_RESET)
+        Me.lblCaliSetptUnitA.Location = New System.Drawing.Point(171, 15)
         Me.lblCaliSetptUnitA.Name = "lblCaliSetptUnitA"
-        Me.lblCaliSetptUnitA.Size = New System.Drawing.Size(57, REQRS_CALI_PRESSOFST)
-        Me.lblCaliSetptUnitA.TabIndex = REQRS_CALI_TARE
+        Me.lblCaliSetptUnitA.Size = New System.Drawing.Size(57, 19)
+        Me.lblCaliSetptUnitA.TabIndex = 14
         Me.lblCaliSetptUnitA.Text = "Setpt"
         Me.lblCaliSetptUnitA.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
@@ -596,7 +596,7 @@ Partial Class frmMain
         Me.lblCaliMassA.Location = New System.Drawing.Point(64, 67)
         Me.lblCaliMassA.Name = "lblCaliMassA"
         Me.lblCaliMassA.Size = New System.Drawing.Size(95, 30)
-        Me.lblCaliMassA.TabIndex = REQRS_CALI_TARE
+        Me.lblCaliMassA.TabIndex = 14
         Me.lblCaliMassA.Text = "0.0000"
         Me.lblCaliMassA.TextAlign = System.Drawing.ContentAlignment.BottomCenter
         '
@@ -606,8 +606,8 @@ Partial Class frmMain
         Me.lblCaliTotalUnitA.ForeColor = System.Drawing.Color.Black
         Me.lblCaliTotalUnitA.Location = New System.Drawing.Point(89, 146)
         Me.lblCaliTotalUnitA.Name = "lblCaliTotalUnitA"
-        Me.lblCaliTotalUnitA.Size = New System.Drawing.Size(58, REQRS_CALI_PRESSOFST)
-        Me.lblCaliTotalUnitA.TabIndex = REQRS_CALI_TARE
+        Me.lblCaliTotalUnitA.Size = New System.Drawing.Size(58, 19)
+        Me.lblCaliTotalUnitA.TabIndex = 14
         Me.lblCaliTotalUnitA.Text = "Total"
         Me.lblCaliTotalUnitA.TextAlign = System.Drawing.ContentAlignment.BottomCenter
         '
@@ -616,8 +616,8 @@ Partial Class frmMain
         Me.lblCaliMassUnitA.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lblCaliMassUnitA.Location = New System.Drawing.Point(68, 97)
         Me.lblCaliMassUnitA.Name = "lblCaliMassUnitA"
-        Me.lblCaliMassUnitA.Size = New System.Drawing.Size(91, REQRS_CALI_PRESSOFST)
-        Me.lblCaliMassUnitA.TabIndex = REQRS_CALI_TARE
+        Me.lblCaliMassUnitA.Size = New System.Drawing.Size(91, 19)
+        Me.lblCaliMassUnitA.TabIndex = 14
         Me.lblCaliMassUnitA.Text = "Mass"
         Me.lblCaliMassUnitA.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
@@ -627,8 +627,8 @@ Partial Class frmMain
         Me.lblCaliVolumeUnitA.ForeColor = System.Drawing.Color.Black
         Me.lblCaliVolumeUnitA.Location = New System.Drawing.Point(5, 146)
         Me.lblCaliVolumeUnitA.Name = "lblCaliVolumeUnitA"
-        Me.lblCaliVolumeUnitA.Size = New System.Drawing.Size(58, REQRS_CALI_PRESSOFST)
-        Me.lblCaliVolumeUnitA.TabIndex = REQRS_CALI_TARE
+        Me.lblCaliVolumeUnitA.Size = New System.Drawing.Size(58, 19)
+        Me.lblCaliVolumeUnitA.TabIndex = 14
         Me.lblCaliVolumeUnitA.Text = "Volume"
         Me.lblCaliVolumeUnitA.TextAlign = System.Drawing.ContentAlignment.BottomCenter
         '
@@ -636,10 +636,10 @@ Partial Class frmMain
         '
         Me.lblCaliPressUnitA.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lblCaliPressUnitA.ForeColor = System.Drawing.Color.Black
-        Me.lblCaliPressUnitA.Location = New System.Drawing.Point(6, REQRS_CALI_RESET)
+        Me.lblCaliPressUnitA.Location = New System.Drawing.Point(6, 15)
         Me.lblCaliPressUnitA.Name = "lblCaliPressUnitA"
-        Me.lblCaliPressUnitA.Size = New System.Drawing.Size(57, REQRS_CALI_PRESSOFST)
-        Me.lblCaliPressUnitA.TabIndex = REQRS_CALI_TARE
+        Me.lblCaliPressUnitA.Size = New System.Drawing.Size(57, 19)
+        Me.lblCaliPressUnitA.TabIndex = 14
         Me.lblCaliPressUnitA.Text = "PSIA"
         Me.lblCaliPressUnitA.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
@@ -648,8 +648,8 @@ Partial Class frmMain
         Me.lblCaliSetptA.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lblCaliSetptA.Location = New System.Drawing.Point(171, 34)
         Me.lblCaliSetptA.Name = "lblCaliSetptA"
-        Me.lblCaliSetptA.Size = New System.Drawing.Size(57, REQRS_CALI_PRESSOFST)
-        Me.lblCaliSetptA.TabIndex = REQRS_CALI_TARE
+        Me.lblCaliSetptA.Size = New System.Drawing.Size(57, 19)
+        Me.lblCaliSetptA.TabIndex = 14
         Me.lblCaliSetptA.Text = "0.0000"
         Me.lblCaliSetptA.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
@@ -659,8 +659,8 @@ Partial Class frmMain
         Me.lblCaliTempA.ForeColor = System.Drawing.SystemColors.ControlText
         Me.lblCaliTempA.Location = New System.Drawing.Point(89, 34)
         Me.lblCaliTempA.Name = "lblCaliTempA"
-        Me.lblCaliTempA.Size = New System.Drawing.Size(57, REQRS_CALI_PRESSOFST)
-        Me.lblCaliTempA.TabIndex = REQRS_CALI_TARE
+        Me.lblCaliTempA.Size = New System.Drawing.Size(57, 19)
+        Me.lblCaliTempA.TabIndex = 14
         Me.lblCaliTempA.Text = "0.0000"
         Me.lblCaliTempA.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
@@ -676,17 +676,17 @@ Partial Class frmMain
         Me.grpCali2.Location = New System.Drawing.Point(700, 294)
         Me.grpCali2.Name = "grpCali2"
         Me.grpCali2.Size = New System.Drawing.Size(292, 108)
-        Me.grpCali2.TabIndex = REQRS_USER_COMMAND
+        Me.grpCali2.TabIndex = 12
         Me.grpCali2.TabStop = False
         Me.grpCali2.Text = "Averaging - Reg.47"
         '
         'nudCaliAvePressA
         '
-        Me.nudCaliAvePressA.Location = New System.Drawing.Point(138, REQRS_CALI_RD_APSENS)
+        Me.nudCaliAvePressA.Location = New System.Drawing.Point(138, 21)
         Me.nudCaliAvePressA.Maximum = New Decimal(New Integer() {255, 0, 0, 0})
         Me.nudCaliAvePressA.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
         Me.nudCaliAvePressA.Name = "nudCaliAvePressA"
-        Me.nudCaliAvePressA.Size = New System.Drawing.Size(74, REQRS_CALI_PRESSOFST)
+        Me.nudCaliAvePressA.Size = New System.Drawing.Size(74, 19)
         Me.nudCaliAvePressA.TabIndex = 531
         Me.nudCaliAvePressA.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.nudCaliAvePressA.Value = New Decimal(New Integer() {1, 0, 0, 0})
@@ -697,7 +697,7 @@ Partial Class frmMain
         Me.nudCaliAveFlowA.Maximum = New Decimal(New Integer() {255, 0, 0, 0})
         Me.nudCaliAveFlowA.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
         Me.nudCaliAveFlowA.Name = "nudCaliAveFlowA"
-        Me.nudCaliAveFlowA.Size = New System.Drawing.Size(74, REQRS_CALI_PRESSOFST)
+        Me.nudCaliAveFlowA.Size = New System.Drawing.Size(74, 19)
         Me.nudCaliAveFlowA.TabIndex = 532
         Me.nudCaliAveFlowA.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.nudCaliAveFlowA.Value = New Decimal(New Integer() {1, 0, 0, 0})
@@ -705,9 +705,9 @@ Partial Class frmMain
         'Label43
         '
         Me.Label43.AutoSize = True
-        Me.Label43.Location = New System.Drawing.Point(REQRS_CALI_RD_LINEARITY, REQRS_CALI_RD_LINEARITY)
+        Me.Label43.Location = New System.Drawing.Point(23, 23)
         Me.Label43.Name = "Label43"
-        Me.Label43.Size = New System.Drawing.Size(107, REQRS_USER_COMMAND)
+        Me.Label43.Size = New System.Drawing.Size(107, 12)
         Me.Label43.TabIndex = 7
         Me.Label43.Text = "Pressure Averaging:"
         '
@@ -716,7 +716,7 @@ Partial Class frmMain
         Me.Label42.AutoSize = True
         Me.Label42.Location = New System.Drawing.Point(44, 48)
         Me.Label42.Name = "Label42"
-        Me.Label42.Size = New System.Drawing.Size(86, REQRS_USER_COMMAND)
+        Me.Label42.Size = New System.Drawing.Size(86, 12)
         Me.Label42.TabIndex = 7
         Me.Label42.Text = "Flow Averaging:"
         '
@@ -724,7 +724,7 @@ Partial Class frmMain
         '
         Me.btnCaliW47A.Location = New System.Drawing.Point(198, 72)
         Me.btnCaliW47A.Name = "btnCaliW47A"
-        Me.btnCaliW47A.Size = New System.Drawing.Size(80, MAX_DEVICE)
+        Me.btnCaliW47A.Size = New System.Drawing.Size(80, 26)
         Me.btnCaliW47A.TabIndex = 535
         Me.btnCaliW47A.Text = "Write"
         Me.btnCaliW47A.UseVisualStyleBackColor = True
@@ -733,16 +733,16 @@ Partial Class frmMain
         '
         Me.btnCaliAveMaxA.Location = New System.Drawing.Point(87, 72)
         Me.btnCaliAveMaxA.Name = "btnCaliAveMaxA"
-        Me.btnCaliAveMaxA.Size = New System.Drawing.Size(56, MAX_DEVICE)
+        Me.btnCaliAveMaxA.Size = New System.Drawing.Size(56, 26)
         Me.btnCaliAveMaxA.TabIndex = 534
         Me.btnCaliAveMaxA.Text = "Max"
         Me.btnCaliAveMaxA.UseVisualStyleBackColor = True
         '
         'btnCaliAveMinA
         '
-        Me.btnCaliAveMinA.Location = New System.Drawing.Point(MAX_DEVICE_INDEX, 73)
+        Me.btnCaliAveMinA.Location = New System.Drawing.Point(25, 73)
         Me.btnCaliAveMinA.Name = "btnCaliAveMinA"
-        Me.btnCaliAveMinA.Size = New System.Drawing.Size(56, MAX_DEVICE)
+        Me.btnCaliAveMinA.Size = New System.Drawing.Size(56, 26)
         Me.btnCaliAveMinA.TabIndex = 533
         Me.btnCaliAveMinA.Text = "Min"
         Me.btnCaliAveMinA.UseVisualStyleBackColor = True
@@ -756,8 +756,8 @@ Partial Class frmMain
         Me.GroupBox2.Enabled = False
         Me.GroupBox2.Location = New System.Drawing.Point(700, 237)
         Me.GroupBox2.Name = "GroupBox2"
-        Me.GroupBox2.Size = New System.Drawing.Size(292, MAXROW_DGV_DIAG)
-        Me.GroupBox2.TabIndex = REQRS_USER_COMMAND
+        Me.GroupBox2.Size = New System.Drawing.Size(292, 51)
+        Me.GroupBox2.TabIndex = 12
         Me.GroupBox2.TabStop = False
         Me.GroupBox2.Text = "Pressure Offset - Reg.33"
         '
@@ -765,7 +765,7 @@ Partial Class frmMain
         '
         Me.Button2.Location = New System.Drawing.Point(198, 129)
         Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(84, MAX_DEVICE)
+        Me.Button2.Size = New System.Drawing.Size(84, 26)
         Me.Button2.TabIndex = 4
         Me.Button2.Text = "Write"
         Me.Button2.UseVisualStyleBackColor = True
@@ -774,26 +774,26 @@ Partial Class frmMain
         '
         Me.btnCaliW33A.Location = New System.Drawing.Point(198, 16)
         Me.btnCaliW33A.Name = "btnCaliW33A"
-        Me.btnCaliW33A.Size = New System.Drawing.Size(80, MAX_DEVICE)
+        Me.btnCaliW33A.Size = New System.Drawing.Size(80, 26)
         Me.btnCaliW33A.TabIndex = 530
         Me.btnCaliW33A.Text = "Write"
         Me.btnCaliW33A.UseVisualStyleBackColor = True
         '
         'nudCaliReg33A
         '
-        Me.nudCaliReg33A.Location = New System.Drawing.Point(92, REQRS_CALI_SETPT)
+        Me.nudCaliReg33A.Location = New System.Drawing.Point(92, 20)
         Me.nudCaliReg33A.Maximum = New Decimal(New Integer() {65535, 0, 0, 0})
         Me.nudCaliReg33A.Name = "nudCaliReg33A"
-        Me.nudCaliReg33A.Size = New System.Drawing.Size(MAX_RECORD, REQRS_CALI_PRESSOFST)
+        Me.nudCaliReg33A.Size = New System.Drawing.Size(100, 19)
         Me.nudCaliReg33A.TabIndex = 529
         Me.nudCaliReg33A.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'Label33
         '
         Me.Label33.AutoSize = True
-        Me.Label33.Location = New System.Drawing.Point(50, REQRS_CALI_RD_LINEARITY)
+        Me.Label33.Location = New System.Drawing.Point(50, 23)
         Me.Label33.Name = "Label33"
-        Me.Label33.Size = New System.Drawing.Size(36, REQRS_USER_COMMAND)
+        Me.Label33.Size = New System.Drawing.Size(36, 12)
         Me.Label33.TabIndex = 6
         Me.Label33.Text = "Value:"
         '
@@ -805,8 +805,8 @@ Partial Class frmMain
         Me.grbFlowLinearity.Controls.Add(Me.dgvCaliRegister)
         Me.grbFlowLinearity.Location = New System.Drawing.Point(700, 180)
         Me.grbFlowLinearity.Name = "grbFlowLinearity"
-        Me.grbFlowLinearity.Size = New System.Drawing.Size(292, MAXROW_DGV_DIAG)
-        Me.grbFlowLinearity.TabIndex = REQRS_USER_COMMAND
+        Me.grbFlowLinearity.Size = New System.Drawing.Size(292, 51)
+        Me.grbFlowLinearity.TabIndex = 12
         Me.grbFlowLinearity.TabStop = False
         Me.grbFlowLinearity.Text = "Flow Linearity (100% of F.S. flow) - Reg.43"
         '
@@ -814,7 +814,7 @@ Partial Class frmMain
         '
         Me.Button6.Location = New System.Drawing.Point(198, 129)
         Me.Button6.Name = "Button6"
-        Me.Button6.Size = New System.Drawing.Size(84, MAX_DEVICE)
+        Me.Button6.Size = New System.Drawing.Size(84, 26)
         Me.Button6.TabIndex = 4
         Me.Button6.Text = "Write"
         Me.Button6.UseVisualStyleBackColor = True
@@ -822,27 +822,27 @@ Partial Class frmMain
         'lblCalReg43
         '
         Me.lblCalReg43.AutoSize = True
-        Me.lblCalReg43.Location = New System.Drawing.Point(50, MAX_DEVICE)
+        Me.lblCalReg43.Location = New System.Drawing.Point(50, 26)
         Me.lblCalReg43.Name = "lblCalReg43"
-        Me.lblCalReg43.Size = New System.Drawing.Size(36, REQRS_USER_COMMAND)
+        Me.lblCalReg43.Size = New System.Drawing.Size(36, 12)
         Me.lblCalReg43.TabIndex = 6
         Me.lblCalReg43.Text = "Value:"
         '
         'nudCaliLinearGainA
         '
-        Me.nudCaliLinearGainA.Location = New System.Drawing.Point(92, REQRS_CALI_RD_LINEARITY)
+        Me.nudCaliLinearGainA.Location = New System.Drawing.Point(92, 23)
         Me.nudCaliLinearGainA.Maximum = New Decimal(New Integer() {65535, 0, 0, 0})
         Me.nudCaliLinearGainA.Name = "nudCaliLinearGainA"
-        Me.nudCaliLinearGainA.Size = New System.Drawing.Size(MAX_RECORD, REQRS_CALI_PRESSOFST)
+        Me.nudCaliLinearGainA.Size = New System.Drawing.Size(100, 19)
         Me.nudCaliLinearGainA.TabIndex = 527
         Me.nudCaliLinearGainA.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.nudCaliLinearGainA.Value = New Decimal(New Integer() {32768, 0, 0, 0})
         '
         'dgvCaliRegister
         '
-        Me.dgvCaliRegister.Location = New System.Drawing.Point(198, REQRS_CALI_PRESSOFST)
+        Me.dgvCaliRegister.Location = New System.Drawing.Point(198, 19)
         Me.dgvCaliRegister.Name = "dgvCaliRegister"
-        Me.dgvCaliRegister.Size = New System.Drawing.Size(80, MAX_DEVICE)
+        Me.dgvCaliRegister.Size = New System.Drawing.Size(80, 26)
         Me.dgvCaliRegister.TabIndex = 528
         Me.dgvCaliRegister.Text = "Write"
         Me.dgvCaliRegister.UseVisualStyleBackColor = True
@@ -865,7 +865,7 @@ Partial Class frmMain
         Me.grbFlowGain.Location = New System.Drawing.Point(700, 3)
         Me.grbFlowGain.Name = "grbFlowGain"
         Me.grbFlowGain.Size = New System.Drawing.Size(292, 171)
-        Me.grbFlowGain.TabIndex = REQRS_USER_COMMAND
+        Me.grbFlowGain.TabIndex = 12
         Me.grbFlowGain.TabStop = False
         Me.grbFlowGain.Text = "Flow Gain (25% of F.S. flow) - Reg.26"
         '
@@ -873,7 +873,7 @@ Partial Class frmMain
         '
         Me.txtCaliCurrGainA.Location = New System.Drawing.Point(92, 75)
         Me.txtCaliCurrGainA.Name = "txtCaliCurrGainA"
-        Me.txtCaliCurrGainA.Size = New System.Drawing.Size(MAX_RECORD, REQRS_CALI_PRESSOFST)
+        Me.txtCaliCurrGainA.Size = New System.Drawing.Size(100, 19)
         Me.txtCaliCurrGainA.TabIndex = 523
         '
         'lblCaliNewGain1
@@ -883,7 +883,7 @@ Partial Class frmMain
         Me.lblCaliNewGain1.ForeColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
         Me.lblCaliNewGain1.Location = New System.Drawing.Point(92, 114)
         Me.lblCaliNewGain1.Name = "lblCaliNewGain1"
-        Me.lblCaliNewGain1.Size = New System.Drawing.Size(MAX_RECORD, REQRS_CALI_PRESSOFST)
+        Me.lblCaliNewGain1.Size = New System.Drawing.Size(100, 19)
         Me.lblCaliNewGain1.TabIndex = 10
         Me.lblCaliNewGain1.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
@@ -894,7 +894,7 @@ Partial Class frmMain
         Me.lblCaliNewGainA.ForeColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
         Me.lblCaliNewGainA.Location = New System.Drawing.Point(92, 136)
         Me.lblCaliNewGainA.Name = "lblCaliNewGainA"
-        Me.lblCaliNewGainA.Size = New System.Drawing.Size(MAX_RECORD, REQRS_CALI_PRESSOFST)
+        Me.lblCaliNewGainA.Size = New System.Drawing.Size(100, 19)
         Me.lblCaliNewGainA.TabIndex = 8
         Me.lblCaliNewGainA.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
@@ -903,7 +903,7 @@ Partial Class frmMain
         Me.Label4.AutoSize = True
         Me.Label4.Location = New System.Drawing.Point(30, 117)
         Me.Label4.Name = "Label4"
-        Me.Label4.Size = New System.Drawing.Size(56, REQRS_USER_COMMAND)
+        Me.Label4.Size = New System.Drawing.Size(56, 12)
         Me.Label4.TabIndex = 7
         Me.Label4.Text = "New Gain:"
         '
@@ -912,16 +912,16 @@ Partial Class frmMain
         Me.Label45.AutoSize = True
         Me.Label45.Location = New System.Drawing.Point(18, 139)
         Me.Label45.Name = "Label45"
-        Me.Label45.Size = New System.Drawing.Size(66, REQRS_USER_COMMAND)
+        Me.Label45.Size = New System.Drawing.Size(66, 12)
         Me.Label45.TabIndex = 7
         Me.Label45.Text = "Addr. Value:"
         '
         'Label35
         '
         Me.Label35.AutoSize = True
-        Me.Label35.Location = New System.Drawing.Point(REQRS_CALI_TARE, 80)
+        Me.Label35.Location = New System.Drawing.Point(14, 80)
         Me.Label35.Name = "Label35"
-        Me.Label35.Size = New System.Drawing.Size(72, REQRS_USER_COMMAND)
+        Me.Label35.Size = New System.Drawing.Size(72, 12)
         Me.Label35.TabIndex = 7
         Me.Label35.Text = "Current Gain:"
         '
@@ -930,7 +930,7 @@ Partial Class frmMain
         Me.Label3.AutoSize = True
         Me.Label3.Location = New System.Drawing.Point(31, 55)
         Me.Label3.Name = "Label3"
-        Me.Label3.Size = New System.Drawing.Size(53, REQRS_USER_COMMAND)
+        Me.Label3.Size = New System.Drawing.Size(53, 12)
         Me.Label3.TabIndex = 7
         Me.Label3.Text = "Indicated:"
         '
@@ -939,7 +939,7 @@ Partial Class frmMain
         Me.Label2.AutoSize = True
         Me.Label2.Location = New System.Drawing.Point(46, 30)
         Me.Label2.Name = "Label2"
-        Me.Label2.Size = New System.Drawing.Size(40, REQRS_USER_COMMAND)
+        Me.Label2.Size = New System.Drawing.Size(40, 12)
         Me.Label2.TabIndex = 7
         Me.Label2.Text = "Actual:"
         '
@@ -947,21 +947,21 @@ Partial Class frmMain
         '
         Me.txtCaliCurrDispA.Location = New System.Drawing.Point(92, 52)
         Me.txtCaliCurrDispA.Name = "txtCaliCurrDispA"
-        Me.txtCaliCurrDispA.Size = New System.Drawing.Size(MAX_RECORD, REQRS_CALI_PRESSOFST)
+        Me.txtCaliCurrDispA.Size = New System.Drawing.Size(100, 19)
         Me.txtCaliCurrDispA.TabIndex = 522
         '
         'txtCaliActualFlowB
         '
-        Me.txtCaliActualFlowB.Location = New System.Drawing.Point(92, STATUS_STRIP_HEIGHT)
+        Me.txtCaliActualFlowB.Location = New System.Drawing.Point(92, 27)
         Me.txtCaliActualFlowB.Name = "txtCaliActualFlowB"
-        Me.txtCaliActualFlowB.Size = New System.Drawing.Size(MAX_RECORD, REQRS_CALI_PRESSOFST)
+        Me.txtCaliActualFlowB.Size = New System.Drawing.Size(100, 19)
         Me.txtCaliActualFlowB.TabIndex = 521
         '
         'btnCaliW26A
         '
         Me.btnCaliW26A.Location = New System.Drawing.Point(198, 132)
         Me.btnCaliW26A.Name = "btnCaliW26A"
-        Me.btnCaliW26A.Size = New System.Drawing.Size(80, MAX_DEVICE)
+        Me.btnCaliW26A.Size = New System.Drawing.Size(80, 26)
         Me.btnCaliW26A.TabIndex = 526
         Me.btnCaliW26A.Text = "Write"
         Me.btnCaliW26A.UseVisualStyleBackColor = True
@@ -970,7 +970,7 @@ Partial Class frmMain
         '
         Me.btnCalCaliclate.Location = New System.Drawing.Point(198, 102)
         Me.btnCalCaliclate.Name = "btnCalCaliclate"
-        Me.btnCalCaliclate.Size = New System.Drawing.Size(80, MAX_DEVICE)
+        Me.btnCalCaliclate.Size = New System.Drawing.Size(80, 26)
         Me.btnCalCaliclate.TabIndex = 525
         Me.btnCalCaliclate.Text = "Calclate"
         Me.btnCalCaliclate.UseVisualStyleBackColor = True
@@ -979,7 +979,7 @@ Partial Class frmMain
         '
         Me.btnCaliGetAll.Location = New System.Drawing.Point(198, 71)
         Me.btnCaliGetAll.Name = "btnCaliGetAll"
-        Me.btnCaliGetAll.Size = New System.Drawing.Size(80, MAX_DEVICE)
+        Me.btnCaliGetAll.Size = New System.Drawing.Size(80, 26)
         Me.btnCaliGetAll.TabIndex = 524
         Me.btnCaliGetAll.Text = "Get All"
         Me.btnCaliGetAll.UseVisualStyleBackColor = True
@@ -988,14 +988,14 @@ Partial Class frmMain
         '
         Me.txtCaliCommand.Location = New System.Drawing.Point(460, 383)
         Me.txtCaliCommand.Name = "txtCaliCommand"
-        Me.txtCaliCommand.Size = New System.Drawing.Size(166, REQRS_CALI_PRESSOFST)
+        Me.txtCaliCommand.Size = New System.Drawing.Size(166, 19)
         Me.txtCaliCommand.TabIndex = 510
         '
         'btnCaliClear
         '
         Me.btnCaliClear.Location = New System.Drawing.Point(460, 351)
         Me.btnCaliClear.Name = "btnCaliClear"
-        Me.btnCaliClear.Size = New System.Drawing.Size(48, MAX_DEVICE)
+        Me.btnCaliClear.Size = New System.Drawing.Size(48, 26)
         Me.btnCaliClear.TabIndex = 508
         Me.btnCaliClear.Text = "Clear"
         Me.btnCaliClear.UseVisualStyleBackColor = True
@@ -1004,7 +1004,7 @@ Partial Class frmMain
         '
         Me.btnCaliSend.Location = New System.Drawing.Point(632, 379)
         Me.btnCaliSend.Name = "btnCaliSend"
-        Me.btnCaliSend.Size = New System.Drawing.Size(48, MAX_DEVICE)
+        Me.btnCaliSend.Size = New System.Drawing.Size(48, 26)
         Me.btnCaliSend.TabIndex = 511
         Me.btnCaliSend.Text = "Send"
         Me.btnCaliSend.UseVisualStyleBackColor = True
@@ -1013,16 +1013,16 @@ Partial Class frmMain
         '
         Me.btnResetMonitor.Location = New System.Drawing.Point(921, 643)
         Me.btnResetMonitor.Name = "btnResetMonitor"
-        Me.btnResetMonitor.Size = New System.Drawing.Size(75, REQRS_CALI_RD_LINEARITY)
+        Me.btnResetMonitor.Size = New System.Drawing.Size(75, 23)
         Me.btnResetMonitor.TabIndex = 2
         Me.btnResetMonitor.Text = "リセット"
         Me.btnResetMonitor.UseVisualStyleBackColor = True
         '
         'btnPortOpen
         '
-        Me.btnPortOpen.Location = New System.Drawing.Point(REQRS_USER_COMMAND, 643)
+        Me.btnPortOpen.Location = New System.Drawing.Point(12, 643)
         Me.btnPortOpen.Name = "btnPortOpen"
-        Me.btnPortOpen.Size = New System.Drawing.Size(89, REQRS_CALI_RD_LINEARITY)
+        Me.btnPortOpen.Size = New System.Drawing.Size(89, 23)
         Me.btnPortOpen.TabIndex = 0
         Me.btnPortOpen.Text = CAPTION_BUTTON_OPEN
         Me.btnPortOpen.UseVisualStyleBackColor = True
@@ -1035,7 +1035,7 @@ Partial Class frmMain
         Me.tssPortName.Margin = New System.Windows.Forms.Padding(0)
         Me.tssPortName.Name = "tssPortName"
         Me.tssPortName.Size = New System.Drawing.Size(37, STATUS_STRIP_HEIGHT)
-        Me.tssPortName.Text = DISABLE_SCROLLBAR
+        Me.tssPortName.Text = "-----"
         Me.tssPortName.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'sstStatus

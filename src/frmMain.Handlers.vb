@@ -249,17 +249,17 @@ Partial Public Class frmMain
 		btnRequestStart.Top = mPosi_btnRequestStart.posiT + chSizeH
 		'モニタタブ：アラームリセットボタンの位置
 		btnResetMonitor.Top = mPosi_btnResetAlarm.posiT + chSizeH
-		' This reduces to chSizeW > -MAX_RECORD. The button follows the right edge until the form
-		' is MAX_RECORD or more pixels narrower than its design width. From then on it stays at
-		' its design position.
-		If (mPosi_btnResetAlarm.posiL - MAX_RECORD < mPosi_btnResetAlarm.posiL + chSizeW) Then
+		' This reduces to chSizeW > -100. The button follows the right edge until the form is 100
+		' or more pixels narrower than its design width. From then on it stays at its design
+		' position.
+		If (mPosi_btnResetAlarm.posiL - 100 < mPosi_btnResetAlarm.posiL + chSizeW) Then
 			btnResetMonitor.Left = mPosi_btnResetAlarm.posiL + chSizeW
 		Else
 			btnResetMonitor.Left = mPosi_btnResetAlarm.posiL
 		End If
 		'モニタタブ：設定温度１がScサーボの時に表示される自動運転１ボタンの位置
 		btnSetptAuto1Start.Top = mPosi_btnSetptAuto1Start.posiT + chSizeH
-		If (mPosi_btnSetptAuto1Start.posiL - MAX_RECORD < mPosi_btnSetptAuto1Start.posiL + chSizeW) Then
+		If (mPosi_btnSetptAuto1Start.posiL - 100 < mPosi_btnSetptAuto1Start.posiL + chSizeW) Then
 			btnSetptAuto1Start.Left = mPosi_btnSetptAuto1Start.posiL + chSizeW
 		Else
 			btnSetptAuto1Start.Left = mPosi_btnSetptAuto1Start.posiL

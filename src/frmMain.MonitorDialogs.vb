@@ -35,14 +35,14 @@ Partial Public Class frmMain
         lblCaliRegVal10.Text = val
 
         slave = "A"
-        start_address = REQRS_USER_UNLOCK
+        start_address = 11
         val = lblCaliRegVal11.Text
         str = ""
         Read_RegN(slave, start_address, val, str)
         lblCaliRegVal11.Text = val
 
         slave = "A"
-        start_address = REQRS_CALI
+        start_address = 13
         val = lblCaliRegVal13.Text
         str = ""
         Read_RegN(slave, start_address, val, str)

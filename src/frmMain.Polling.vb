@@ -46,10 +46,9 @@ Partial Public Class frmMain
     'User Interface イベント関数
     Private Sub btnResetAlarm_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnResetMonitor.Click
 
-        ' MAX_RECORD is compared with the request cycle in milliseconds. With a cycle above 100
-        ' ms, or when not monitoring, the reset runs at once; otherwise LogRun does it between
-        ' polls. Example: a 50 ms cycle while monitoring defers it.
-        If MAX_RECORD < mSerialPort.RequestCycle OrElse Not mBlnRequestLog Then
+        ' With a request cycle above 100 ms, or when not monitoring, the reset runs at once;
+        ' otherwise LogRun does it between polls. Example: a 50 ms cycle while monitoring defers it.
+        If 100 < mSerialPort.RequestCycle OrElse Not mBlnRequestLog Then
             ResetMonitor()
         Else
             mBlnResetMonitor = True

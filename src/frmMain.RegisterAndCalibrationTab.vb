@@ -231,7 +231,7 @@ Partial Public Class frmMain
                                     ' accepted. Every other register is accepted only when two
                                     ' reads in a row agree; otherwise the last read is kept after
                                     ' 4 tries.
-                                    Case 1 To REQRS_USER_UNLOCK, 13, 14, 15, 105 To 110
+                                    Case 1 To 11, 13, 14, 15, 105 To 110
                                         Exit For
                                     Case Else
                                         If _regVal = _lastVal Then Exit For

@@ -118,7 +118,7 @@ Partial Public Class frmMain
         Dim reply As String = ""
         ' This uses the same register as Get_Cali_FlowGain reads, so keep the two in step.
         ' Non-numeric text makes CInt throw before anything is sent.
-        Write_RegN(_id, MAX_DEVICE, CInt(_val), reply)
+        Write_RegN(_id, 26, CInt(_val), reply)
         dispHistry(reply)
     End Sub
     Private Sub Set_Cali_Linearity(ByVal _id As String, ByVal _val As String)
@@ -140,7 +140,7 @@ Partial Public Class frmMain
     Private Sub Get_Cali_FlowGain(ByVal _id As String)
         Dim reply As String = ""
         Dim val As Integer
-        Read_RegN(_id, MAX_DEVICE, val, reply)
+        Read_RegN(_id, 26, val, reply)
         dispHistry(reply)
         txtCaliCurrGainA.Text = CStr(val)
         ' The current displayed flows are copied as starting values for the gain calculation.
@@ -252,7 +252,7 @@ Partial Public Class frmMain
         _modelInfo.ModelType = CStr(mHTModelType(reg74_1 And MASK_REG74_MODEL))
         ' Month is CInt(reg75 / 100), which rounds to nearest rather than truncating. For example,
         ' 1231 gives 12.
-        _modelInfo.Manufacture = CStr((reg74_1 And MASK_REG74_YEAR) + 2000) & "/" & CStr(CInt(reg75_1 / 100)) & "/" & CStr(reg75_1 Mod MAX_RECORD)
+        _modelInfo.Manufacture = CStr((reg74_1 And MASK_REG74_YEAR) + 2000) & "/" & CStr(CInt(reg75_1 / 100)) & "/" & CStr(reg75_1 Mod 100)
         '### Get last calibration date ###
         If False = Read_RegN(_id, 77, reg74_1) Then
             Return False
@@ -261,7 +261,7 @@ Partial Public Class frmMain
         Else
             ' reg74_1 and reg75_1 are reused for registers 77/78. The model values they held are
             ' already consumed above.
-            _modelInfo.LastCali = CStr(reg74_1 + 2000) & "/" & CStr(CInt(reg75_1 / 100)) & "/" & CStr(reg75_1 Mod MAX_RECORD)
+            _modelInfo.LastCali = CStr(reg74_1 + 2000) & "/" & CStr(CInt(reg75_1 / 100)) & "/" & CStr(reg75_1 Mod 100)
         End If
         '### Read unit parameter ###
         If Not Read_Reg32(_id, flowFS) Then
@@ -295,7 +295,7 @@ Partial Public Class frmMain
         End If
 
         '### Read controller info ###
-        If False = Read_RegN(_id, REQRS_CALI_SETPT, reg74_1) Then
+        If False = Read_RegN(_id, 20, reg74_1) Then
             Return False
         Else
             ' The unit counts as a controller when any bit of the high byte is set.

@@ -31,7 +31,7 @@ Partial Public Class frmMain
         Me.tssState.Margin = New System.Windows.Forms.Padding(0)
         Me.tssState.Name = "tssState"
         Me.tssState.Size = New System.Drawing.Size(37, STATUS_STRIP_HEIGHT)
-        Me.tssState.Text = DISABLE_SCROLLBAR
+        Me.tssState.Text = "-----"
         Me.tssState.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.ToolStripStatusLabel3.Font = New System.Drawing.Font("メイリオ", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.ToolStripStatusLabel3.Margin = New System.Windows.Forms.Padding(0)
@@ -43,7 +43,7 @@ Partial Public Class frmMain
         Me.tssRequestCycle.Margin = New System.Windows.Forms.Padding(0)
         Me.tssRequestCycle.Name = "tssRequestCycle"
         Me.tssRequestCycle.Size = New System.Drawing.Size(37, STATUS_STRIP_HEIGHT)
-        Me.tssRequestCycle.Text = DISABLE_SCROLLBAR
+        Me.tssRequestCycle.Text = "-----"
         Me.tssRequestCycle.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.ToolStripStatusLabel4.Font = New System.Drawing.Font("メイリオ", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.ToolStripStatusLabel4.Margin = New System.Windows.Forms.Padding(0)
@@ -68,14 +68,14 @@ Partial Public Class frmMain
         Me.tssDebugA.Font = New System.Drawing.Font("HGPｺﾞｼｯｸM", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.tssDebugA.ForeColor = System.Drawing.SystemColors.Control
         Me.tssDebugA.Name = "tssDebugA"
-        Me.tssDebugA.Size = New System.Drawing.Size(REQRS_CALI_SETPT, REQRS_CALI_RD_FLOWGAIN)
+        Me.tssDebugA.Size = New System.Drawing.Size(20, 22)
         Me.tssDebugA.Text = "01"
         Me.tssDebugA.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.tssDebugB.AutoSize = False
         Me.tssDebugB.Font = New System.Drawing.Font("HGPｺﾞｼｯｸM", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.tssDebugB.ForeColor = System.Drawing.SystemColors.Control
         Me.tssDebugB.Name = "tssDebugB"
-        Me.tssDebugB.Size = New System.Drawing.Size(50, REQRS_CALI_RD_FLOWGAIN)
+        Me.tssDebugB.Size = New System.Drawing.Size(50, 22)
         Me.tssDebugB.Text = "100.000"
         Me.tssDebugB.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.tssDebugC.AutoSize = False
@@ -83,7 +83,7 @@ Partial Public Class frmMain
         Me.tssDebugC.Font = New System.Drawing.Font("HGPｺﾞｼｯｸM", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.tssDebugC.ForeColor = System.Drawing.SystemColors.Control
         Me.tssDebugC.Name = "tssDebugC"
-        Me.tssDebugC.Size = New System.Drawing.Size(50, REQRS_CALI_RD_FLOWGAIN)
+        Me.tssDebugC.Size = New System.Drawing.Size(50, 22)
         Me.tssDebugC.Text = "0.000"
         Me.tssDebugC.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.tssDebugD.AutoSize = False
@@ -91,20 +91,20 @@ Partial Public Class frmMain
         Me.tssDebugD.Font = New System.Drawing.Font("HGPｺﾞｼｯｸM", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.tssDebugD.ForeColor = System.Drawing.SystemColors.Control
         Me.tssDebugD.Name = "tssDebugD"
-        Me.tssDebugD.Size = New System.Drawing.Size(50, REQRS_CALI_RD_FLOWGAIN)
+        Me.tssDebugD.Size = New System.Drawing.Size(50, 22)
         Me.tssDebugD.Text = "0000000"
         Me.tssDebugD.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.btnRequestStart.Enabled = False
         Me.btnRequestStart.Location = New System.Drawing.Point(107, 643)
         Me.btnRequestStart.Name = "btnRequestStart"
-        Me.btnRequestStart.Size = New System.Drawing.Size(75, REQRS_CALI_RD_LINEARITY)
+        Me.btnRequestStart.Size = New System.Drawing.Size(75, 23)
         Me.btnRequestStart.TabIndex = 1
         Me.btnRequestStart.Text = CAPTION_BUTTON_START
         Me.btnRequestStart.UseVisualStyleBackColor = True
         Me.btnUserUnlock2.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.btnUserUnlock2.Location = New System.Drawing.Point(84, 18)
         Me.btnUserUnlock2.Name = "btnUserUnlock2"
-        Me.btnUserUnlock2.Size = New System.Drawing.Size(72, MAX_DEVICE)
+        Me.btnUserUnlock2.Size = New System.Drawing.Size(72, 26)
         Me.btnUserUnlock2.TabIndex = 58
         Me.btnUserUnlock2.Tag = "1"
         Me.btnUserUnlock2.Text = "ロック解除"
@@ -112,14 +112,14 @@ Partial Public Class frmMain
         Me.btnSetptAuto1Start.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.btnSetptAuto1Start.Location = New System.Drawing.Point(804, 644)
         Me.btnSetptAuto1Start.Name = "btnSetptAuto1Start"
-        Me.btnSetptAuto1Start.Size = New System.Drawing.Size(88, REQRS_CALI_RD_LINEARITY)
+        Me.btnSetptAuto1Start.Size = New System.Drawing.Size(88, 23)
         Me.btnSetptAuto1Start.TabIndex = 128
         Me.btnSetptAuto1Start.Tag = "1"
         Me.btnSetptAuto1Start.Text = "流量自動制御"
         Me.btnSetptAuto1Start.UseVisualStyleBackColor = True
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(STATUS_STRIP_WIDTH, 697)
+        Me.ClientSize = New System.Drawing.Size(1008, 697)
         Me.Controls.Add(Me.btnSetptAuto1Start)
         Me.Controls.Add(Me.tabMain)
         Me.Controls.Add(Me.btnRequestStart)
