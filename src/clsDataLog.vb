@@ -90,7 +90,7 @@ Public Class clsDataLog
             End If
             ' SavePath is joined without a separator, so it must end with "\". The default path
             ' does.
-            mMySavePath = mLogSettings.SavePath & "FV2_" & mMyIdNum & "\"
+            mMySavePath = mLogSettings.SavePath & frmMain.MY_SHORT_NAME & "_" & mMyIdNum & "\"
 
         Catch ex As Exception
             frmMain.ShowWarningMessage(ex, CLASS_NAME, "New [" & mMyIdNum & "]")
@@ -268,7 +268,7 @@ Public Class clsDataLog
         Dim w As DateTime = DateTime.Now
         ' The title has one-second resolution, so two starts within the same second get the same
         ' name and append to the same file.
-        mFileTitle = "FV2_" & mMyIdNum & "_" &
+        mFileTitle = frmMain.MY_SHORT_NAME & "_" & mMyIdNum & "_" &
                      w.ToString("yyMMddHHmmss")
     End Sub
 
@@ -384,7 +384,7 @@ LINE_EXIT:
         End Get
         Set(ByVal value As String)
             mLogSettings.SavePath = value
-            mMySavePath = value & "FV2_" & mMyIdNum & "\"
+            mMySavePath = value & frmMain.MY_SHORT_NAME & "_" & mMyIdNum & "\"
         End Set
     End Property
     Public Property SaveMethod As Integer

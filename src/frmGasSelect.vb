@@ -19,7 +19,7 @@ Public Class frmGasSelect
         lblPresentGas.Text &= mGas
         ' Setting the index raises SelectedIndexChanged, which fills the gas list before the
         ' category box is disabled, so units below version 5 only see the first category.
-        If mVer < 5 Then '2011/4/11
+        If mVer < frmMain.FUNC5V_ENABLE_VER Then '2011/4/11
             cmbSelectGasCategory.SelectedIndex = 0
             cmbSelectGasCategory.Enabled = False
         End If

@@ -39,8 +39,8 @@ Partial Public Class frmMain
 
         ' With no unit selected, the ID is empty, so this clears any request pending in slot 2
         ' instead of queueing one. The other per-unit handlers do the same for their slots.
-        mCmdRequest(2).id = _unitID
-        mCmdRequest(2).val = _pressAve
+        mCmdRequest(REQRS_USER_PRESSAVE).id = _unitID
+        mCmdRequest(REQRS_USER_PRESSAVE).val = _pressAve
     End Sub
 
     Private Sub btnUserFlowAveN_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnUserFlowAveWr1.Click, btnUserFlowAveWr2.Click, btnUserFlowAveWr3.Click
@@ -58,8 +58,8 @@ Partial Public Class frmMain
                 _flowAve = nudUserFlowAve3.Value.ToString
         End Select
 
-        mCmdRequest(1).id = _unitID
-        mCmdRequest(1).val = _flowAve
+        mCmdRequest(REQRS_USER_FLOWAVE).id = _unitID
+        mCmdRequest(REQRS_USER_FLOWAVE).val = _flowAve
     End Sub
 
     Private Sub btnUserZeroBandN_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnUserZeroBandWr1.Click, btnUserZeroBandWr2.Click, btnUserZeroBandWr3.Click
@@ -77,8 +77,8 @@ Partial Public Class frmMain
                 _zeroband = nudUserZeroBand3.Value
         End Select
 
-        mCmdRequest(0).id = _unitID
-        mCmdRequest(0).val = _zeroband
+        mCmdRequest(REQRS_USER_ZEROBAND).id = _unitID
+        mCmdRequest(REQRS_USER_ZEROBAND).val = _zeroband
     End Sub
     Private Sub btnUserCommandN_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnUserCommand1.Click, btnUserCommand2.Click, btnUserCommand3.Click
         Dim _unitID As String = ""
@@ -127,8 +127,8 @@ Partial Public Class frmMain
         If cmbUserUnitID1.SelectedIndex <> -1 Then
             ' The zero setpoint is queued only when a unit is selected. The highlight and the
             ' running state are reset either way.
-            mCmdRequest(3).id = CType(cmbUserUnitID1.SelectedItem, String)
-            mCmdRequest(3).val = CStr(0)
+            mCmdRequest(REQRS_USER_SETPT).id = CType(cmbUserUnitID1.SelectedItem, String)
+            mCmdRequest(REQRS_USER_SETPT).val = CStr(0)
         End If
 
         '   Change Control No Color
@@ -208,8 +208,8 @@ Partial Public Class frmMain
         If _start = True Then
             ' Starting sends step 0's setpoint right away. Later steps are sent from
             ' UserSetpuAuto.
-            mCmdRequest(3).id = CType(cmbUserUnitID1.SelectedItem, String)
-            mCmdRequest(3).val = mAutoSetpt(0).SetPoint.Text
+            mCmdRequest(REQRS_USER_SETPT).id = CType(cmbUserUnitID1.SelectedItem, String)
+            mCmdRequest(REQRS_USER_SETPT).val = mAutoSetpt(0).SetPoint.Text
             mAutoSetpt(0).SetPtNumber.BackColor = Color.Aquamarine
         End If
 
@@ -266,8 +266,8 @@ Partial Public Class frmMain
                     End If
 
                     '   Write Command
-                    mCmdRequest(3).id = CType(cmbUserUnitID1.SelectedItem, String)
-                    mCmdRequest(3).val = _setpt
+                    mCmdRequest(REQRS_USER_SETPT).id = CType(cmbUserUnitID1.SelectedItem, String)
+                    mCmdRequest(REQRS_USER_SETPT).val = _setpt
 
                     ' May store the array length, which the stop handler guards against.
                     mAutoSetptIndex = _setptIndex
@@ -327,48 +327,48 @@ Partial Public Class frmMain
 
                 If _unitInfo.SerialNum > 0 Then
                     Select Case _cmdNum
-                        Case 4, 14
+                        Case REQRS_USER_TARE, REQRS_CALI_TARE
                             _result = mSerialPort.WriteCommand(.id, .val, _errmsg)
-                        Case 6
+                        Case REQRS_USER_GAS
                             _result = mSerialPort.WriteCommand(.id, .val, _errmsg)
                             Get_Fluid(mHTIndexID(.id), _unitInfo.ModelType, _unitInfo.SoftVerMajor)
-                        Case 3
+                        Case REQRS_USER_SETPT
                             ' Setpoint requests in slot 3 come from both the manual and the timed
                             ' sequence handlers, so the latest one queued wins.
                             Set_SetPoint(.id, .val)
-                        Case 7
+                        Case REQRS_USER_ID
                             Set_UnitID(.id, .val)
-                        Case 5, 15
+                        Case REQRS_USER_RESET, REQRS_CALI_RESET
                             _result = mSerialPort.WriteCommand(.id, .val, _errmsg)
-                        Case 0
+                        Case REQRS_USER_ZEROBAND
                             Set_ZeroBandN(.id, .val)
-                        Case 1
+                        Case REQRS_USER_FLOWAVE
                             Set_FlowAve(.id, .val)
-                        Case 2
+                        Case REQRS_USER_PRESSAVE
                             Set_PressAve(.id, .val)
-                        Case 10, 11
+                        Case REQRS_USER_LOCK, REQRS_USER_UNLOCK
                             _result = mSerialPort.WriteCommand(.id, .val, _errmsg)
 
                         Case REQRS_USER_COMMAND
                             ' User commands are sent as typed, through the direct write.
                             _result = mSerialPort.WriteCommandDirect(.id, .val, _errmsg)
-                        Case 16
+                        Case REQRS_CALI_FLOWGAIN
                             Set_Cali_FlowGain(.id, .val)
-                        Case 17
+                        Case REQRS_CALI_LINEARITY
                             Set_Cali_Linearity(.id, .val)
-                        Case 18
+                        Case REQRS_CALI_AVERAGING
                             Set_Cali_Averaging(.id, .val)
-                        Case 19
+                        Case REQRS_CALI_PRESSOFST
                             Set_Cali_PressOffset(.id, .val)
-                        Case 20
+                        Case REQRS_CALI_SETPT
                             Set_Cali_SetPoint(.id, CInt(.val))
-                        Case 21
+                        Case REQRS_CALI_RD_APSENS
                             Get_Cali_APSens(.id)
-                        Case 22
+                        Case REQRS_CALI_RD_FLOWGAIN
                             Get_Cali_FlowGain(.id)
-                        Case 23
+                        Case REQRS_CALI_RD_LINEARITY
                             Get_Cali_Linearity(.id)
-                        Case 13
+                        Case REQRS_CALI
                             Get_Cali_Start()
 
                     End Select

@@ -259,7 +259,7 @@ Partial Public Class frmMain
     Private Sub DrawGraphic()
         Dim iIdx As Integer
 
-        If 1 = tabMain.SelectedIndex Then
+        If TABPAGE_GRAPHIC = tabMain.SelectedIndex Then
             ' cmbDeviceName lists mLogDevicesA in the same order, so its index also serves as the
             ' array index.
             If -1 < cmbDeviceName.SelectedIndex AndAlso cmbDeviceName.SelectedIndex < mLogDevicesA.Length Then
@@ -300,10 +300,10 @@ Partial Public Class frmMain
 
         ' Only seven-character values set the precision. A value of any other length leaves both
         ' flow controls untouched.
-        If _disp1.Length = 7 Then
+        If _disp1.Length = MAX_DISPDATA_DIGIT Then
             ' InStr is 1-based, so "012.345" gives 7 - 4 = 3 decimals. With no dot, InStr returns
             ' 0 and the value has no decimals.
-            iDec = If(InStr(_disp1, ".") = 0, 0, 7 - InStr(_disp1, ".")) 'Get Decimal Point Count
+            iDec = If(InStr(_disp1, ".") = 0, 0, MAX_DISPDATA_DIGIT - InStr(_disp1, ".")) 'Get Decimal Point Count
         Else
             Exit Sub
         End If
@@ -344,9 +344,9 @@ Partial Public Class frmMain
 
     Private Sub tabMain_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tabMain.SelectedIndexChanged
         Select Case CType(sender, TabControl).SelectedIndex
-            Case 0 'Monitor
+            Case TABPAGE_MONITOR1
                 dgvMonitor1.CurrentCell = Nothing
-            Case 1 'Graph
+            Case TABPAGE_GRAPHIC
                 ' Saved before the list is rebuilt so the same device can be reselected. An index
                 ' that is no longer in range falls back to the first device.
                 Dim iIdx As Integer = cmbDeviceName.SelectedIndex

@@ -546,8 +546,8 @@ Partial Public Class frmMain
 		' Each command kind has a fixed slot in mCmdRequest. A new request overwrites a pending
 		' one of the same kind rather than queueing behind it. If no unit is selected, id is
 		' queued as "".
-		mCmdRequest(7).id = unitName
-		mCmdRequest(7).val = CStr(CType(sender, ComboBox).Tag)
+		mCmdRequest(REQRS_USER_ID).id = unitName
+		mCmdRequest(REQRS_USER_ID).val = CStr(CType(sender, ComboBox).Tag)
 	End Sub
 
 	''' <summary>
@@ -561,7 +561,7 @@ Partial Public Class frmMain
 			unit_param = CType(mHTUnitInfo(unitName), clsUnit)
 			' Every name in the unit combo must be a key in mHTUnitInfo. For units with
 			' SoftVerMajor below 5, the category is forced to 0 and locked.
-			If (unit_param.SoftVerMajor < 5) Then
+			If (unit_param.SoftVerMajor < FUNC5V_ENABLE_VER) Then
 				'オリフィス流量計以外の場合、ガスカテゴリー選択を実施しない
 				_cmb_category.SelectedIndex = 0
 				_cmb_category.Enabled = False
@@ -637,8 +637,8 @@ Partial Public Class frmMain
 				End If
 				idxGas = CType(Array.IndexOf(mGasTable, cmbUserGasSelect3.SelectedItem), String)
 		End Select
-		mCmdRequest(6).id = unitName
-		mCmdRequest(6).val = "$$" & idxGas
+		mCmdRequest(REQRS_USER_GAS).id = unitName
+		mCmdRequest(REQRS_USER_GAS).val = "$$" & idxGas
 	End Sub
 
 	''' <summary>
@@ -662,8 +662,8 @@ Partial Public Class frmMain
 					unitName = CType(cmbUserUnitID3.SelectedItem, String)
 				End If
 		End Select
-		mCmdRequest(4).id = unitName
-		mCmdRequest(4).val = cmdValveOpen
+		mCmdRequest(REQRS_USER_TARE).id = unitName
+		mCmdRequest(REQRS_USER_TARE).val = cmdValveOpen
 	End Sub
 
 	''' <summary>
@@ -693,8 +693,8 @@ Partial Public Class frmMain
 					unitName = CType(cmbUserUnitID3.SelectedItem, String)
 				End If
 		End Select
-		mCmdRequest(10).id = unitName
-		mCmdRequest(10).val = cmdLock
+		mCmdRequest(REQRS_USER_LOCK).id = unitName
+		mCmdRequest(REQRS_USER_LOCK).val = cmdLock
 	End Sub
 
 	''' <summary>
@@ -718,8 +718,8 @@ Partial Public Class frmMain
 					unitName = CType(cmbUserUnitID3.SelectedItem, String)
 				End If
 		End Select
-		mCmdRequest(5).id = unitName
-		mCmdRequest(5).val = cmd
+		mCmdRequest(REQRS_USER_RESET).id = unitName
+		mCmdRequest(REQRS_USER_RESET).val = cmd
 	End Sub
 
 	''' <summary>
@@ -748,8 +748,8 @@ Partial Public Class frmMain
 				End If
 				cmdWr = nudUserSetpt3.Value.ToString()
 		End Select
-		mCmdRequest(3).id = unitName
-		mCmdRequest(3).val = cmdWr
+		mCmdRequest(REQRS_USER_SETPT).id = unitName
+		mCmdRequest(REQRS_USER_SETPT).val = cmdWr
 	End Sub
 
 	''' <summary>
@@ -778,8 +778,8 @@ Partial Public Class frmMain
 				End If
 				cmdClose = CStr(0)
 		End Select
-		mCmdRequest(3).id = unitName
-		mCmdRequest(3).val = cmdClose
+		mCmdRequest(REQRS_USER_SETPT).id = unitName
+		mCmdRequest(REQRS_USER_SETPT).val = cmdClose
 	End Sub
 
 #End Region

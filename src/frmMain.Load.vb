@@ -221,7 +221,7 @@ Partial Public Class frmMain
         Dim DISABLE_PCVC_TAB As Boolean = True
         ' Removes the fifth page, and the pages after it shift down by one index. This throws
         ' ArgumentOutOfRangeException if the designer holds fewer than five pages.
-        tabMain.TabPages.RemoveAt(4)
+        tabMain.TabPages.RemoveAt(TABPAGE_ADMIN)
 
 
         ' Disabling diagnostic tab
@@ -234,7 +234,7 @@ Partial Public Class frmMain
         btnDiagWrite.Visible = True
         btnDiagWrite.Enabled = True
         ' Register numbers above 204 cannot be entered in the selector.
-        nudDiagReg.Maximum = 204
+        nudDiagReg.Maximum = MAX_REGISTER
 
         ' Must run before anything else resizes the form. It fixes the form at MAIN_FORM_WIDTH by
         ' MAIN_FORM_HEIGHT and records that layout as the baseline sizes and positions.

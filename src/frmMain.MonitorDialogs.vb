@@ -83,13 +83,13 @@ Partial Public Class frmMain
         Dim dgv As DataGridView = CType(sender, DataGridView)
         ' Only rows whose first column is checked can be edited. Column 8 holds the setpoint and
         ' column 3 the gas name.
-        If dgv(0, dgv.CurrentRow.Index).Value = True Then
+        If dgv(DGV_INDEX_CHECK, dgv.CurrentRow.Index).Value = True Then
             Dim unit As clsUnit
             Dim unitId As String, oldSetpoint As String, oldGas As String
-            If dgv(8, dgv.CurrentRow.Index).Selected Then
-                oldSetpoint = dgv(8, dgv.CurrentRow.Index).Value
+            If dgv(DGV_INDEX_SETPT, dgv.CurrentRow.Index).Selected Then
+                oldSetpoint = dgv(DGV_INDEX_SETPT, dgv.CurrentRow.Index).Value
                 If IsNumeric(oldSetpoint) Then
-                    unitId = dgv(1, dgv.CurrentRow.Index).Value
+                    unitId = dgv(DGV_INDEX_ID, dgv.CurrentRow.Index).Value
                     Using frm As New frmSetPoint(unitId, oldSetpoint)
                         If frm.ShowDialog() <> DialogResult.OK Then Exit Sub
                     End Using
@@ -97,13 +97,13 @@ Partial Public Class frmMain
                     ' setpoint changes, and a later edit overwrites a request still pending in
                     ' that slot.
                     If oldSetpoint <> ChangeSetPoint Then
-                        mCmdRequest(3).id = unitId
-                        mCmdRequest(3).val = ChangeSetPoint
+                        mCmdRequest(REQRS_USER_SETPT).id = unitId
+                        mCmdRequest(REQRS_USER_SETPT).val = ChangeSetPoint
                     End If
                 End If
-            ElseIf dgv(3, dgv.CurrentRow.Index).Selected Then
-                oldGas = dgv(3, dgv.CurrentRow.Index).Value
-                unitId = dgv(1, dgv.CurrentRow.Index).Value
+            ElseIf dgv(DGV_INDEX_FLUID, dgv.CurrentRow.Index).Selected Then
+                oldGas = dgv(DGV_INDEX_FLUID, dgv.CurrentRow.Index).Value
+                unitId = dgv(DGV_INDEX_ID, dgv.CurrentRow.Index).Value
                 ' unitId must be a key of mHTUnitInfo, or unit is Nothing and reading SoftVerMajor
                 ' fails.
                 unit = CType(mHTUnitInfo(unitId), clsUnit)
@@ -113,10 +113,10 @@ Partial Public Class frmMain
                 ' ChangeGasNumber must be a valid index into mGasTable. The comparison is by gas
                 ' name, not number.
                 If oldGas <> mGasTable(ChangeGasNumber) Then
-                    mCmdRequest(6).id = unitId
+                    mCmdRequest(REQRS_USER_GAS).id = unitId
                     ' The gas command is "$$" followed by the gas number; for example, gas 5
                     ' becomes "$$5". Slot 6 carries gas changes.
-                    mCmdRequest(6).val = "$$" & CStr(ChangeGasNumber)
+                    mCmdRequest(REQRS_USER_GAS).val = "$$" & CStr(ChangeGasNumber)
                 End If
             End If
         End If

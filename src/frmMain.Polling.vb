@@ -29,7 +29,7 @@ Partial Public Class frmMain
         ' shows the daily window cut to hours and minutes, e.g. "08:30:00" and "17:00:00" give
         ' "08:30-17:00".
         X = mDataLog(0).LogMethod
-        If 1 <> X Then
+        If clsDataLog.LOGMETHOD_PERIOD <> X Then
             strValueLogTerm = CStr(_passMin) & " / " & mDataLog(0).LogMinutes.ToString() & "分"
         Else
             dtToday = Date.Now
@@ -117,7 +117,7 @@ Partial Public Class frmMain
         mnuPortSettings.Enabled = True
         btnPortOpen.Text = CAPTION_BUTTON_OPEN
         SetCommStatus(COMSTAT_DISCONNECT)
-        SetDeviceStatusAll("停止")
+        SetDeviceStatusAll(COMSTAT_STOP)
     End Sub
 
 
@@ -193,7 +193,7 @@ Partial Public Class frmMain
                 UnitInfo.SerialNum = 0
                 mHTUnitInfo(strId) = UnitInfo
             Else
-                SetLogStatus(deviceIndex, "停止")
+                SetLogStatus(deviceIndex, COMSTAT_STOP)
             End If
             deviceIndex += 1
         Loop Until deviceIndex > MAX_DEVICE_INDEX
@@ -270,7 +270,7 @@ Partial Public Class frmMain
         btnResetMonitor.Enabled = False
         dgvMonitor1.Columns("ColumnUse").ReadOnly = True
 
-        btnRequestStart.Text = "停止"
+        btnRequestStart.Text = CAPTION_BUTTON_STOP
         SetCommStatus(COMSTAT_RUNNING)
 
         DisableGraphic_ManualMode()
@@ -442,9 +442,7 @@ Partial Public Class frmMain
         Dim i As Integer
 
         'ヘッダーの作成
-        strHeader = "No" & "," _
-        & "日付" & "," _
-        & "時間" & "," _
+        strHeader = CAPTION_LOGTITLE & "," _
         & dgvMonitor1.Columns("ColumnDisp1").HeaderText & "," _
         & dgvMonitor1.Columns("ColumnDisp2").HeaderText & "," _
         & dgvMonitor1.Columns("ColumnDisp3").HeaderText & "," _
@@ -518,12 +516,12 @@ Partial Public Class frmMain
                 End If
             End If
             'データのスクロール処理
-            If (tabMain.SelectedIndex = 1) AndAlso blnTopDraw Then
+            If (tabMain.SelectedIndex = TABPAGE_GRAPHIC) AndAlso blnTopDraw Then
                 DrawGraphic()
                 blnTopDraw = False
             End If
             ' レジスター一覧のスクロール処理
-            If (tabMain.SelectedIndex = 4) AndAlso blnTopRegister Then
+            If (tabMain.SelectedIndex = TABPAGE_ADMIN) AndAlso blnTopRegister Then
                 Get_MonitorRegister()
                 blnTopRegister = False
             End If
@@ -708,7 +706,7 @@ Partial Public Class frmMain
                 Dim blnWrite As Boolean
                 blnWrite = False
                 '受信できる
-                For intTryTimes = 1 To 4
+                For intTryTimes = 1 To REQUEST_RETRY
                     blnWrite = mSerialPort.RequestData(strKeyId, strData)
                     If blnWrite = True Then
                         blnResult = True
@@ -781,7 +779,7 @@ Partial Public Class frmMain
     End Function
 
 
-    Private Function Get_Fluid(ByVal _index As Integer, ByVal _type As String, Optional ByVal _ver As Integer = 6) As Boolean
+    Private Function Get_Fluid(ByVal _index As Integer, ByVal _type As String, Optional ByVal _ver As Integer = FUNC6V_ENABLE_VER) As Boolean
         Dim blnResult As Boolean
         Dim intGasNo As Integer
         Dim strValue2 As Double
@@ -796,7 +794,7 @@ Partial Public Class frmMain
                 If mSerialPort.IsOpen Then
                     ' Version 6 and above reads the gas number over Modbus; lower versions use the
                     ' other register command.
-                    If 6 <= _ver Then
+                    If FUNC6V_ENABLE_VER <= _ver Then
                         ' Modbus コマンド
                         blnResult = Read_RegN(mNameID(_index), &H7D, intGasNo, "")    '0x7Dは125(125h,295)
 
@@ -840,7 +838,7 @@ Partial Public Class frmMain
         mNoReplyTimes(_index) += 1
         ' The status changes only on the 11th failure in a row. With 4 tries per poll, that is 44
         ' unanswered requests.
-        If 10 < mNoReplyTimes(_index) Then
+        If ERR_NOREPLY_COUNT < mNoReplyTimes(_index) Then
             SetLogStatus(_index, COMSTAT_NOREPLY)
         End If
     End Sub

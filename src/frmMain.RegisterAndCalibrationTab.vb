@@ -525,7 +525,7 @@ Partial Public Class frmMain
                     ' 64000 counts stand for full scale, as with the 25, 50 and 75 % buttons.
                     ' Example: FS 200 and flow 50 give 16000. The result is not rounded, so a
                     ' fractional value may be sent as text.
-                    mCmdRequest(REQRS_CALI_SETPT).val = CStr(CDbl(txtCaliFlowNA.Text) * 64000 / CDbl(lblCaliFSA.Text))
+                    mCmdRequest(REQRS_CALI_SETPT).val = CStr(CDbl(txtCaliFlowNA.Text) * SETPOINT_GAIN_FS / CDbl(lblCaliFSA.Text))
                 End If
             End If
         Else
@@ -536,8 +536,8 @@ Partial Public Class frmMain
     'ゲインを上書きしてSWを戻す。
     Private Sub btnCalW26A_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCaliW26A.Click
         If "" <> lblCaliNewGainA.Text And IsNumeric(lblCaliNewGainA.Text) Then
-            mCmdRequest(16).id = "A"
-            mCmdRequest(16).val = CStr(CInt(lblCaliNewGainA.Text))
+            mCmdRequest(REQRS_CALI_FLOWGAIN).id = "A"
+            mCmdRequest(REQRS_CALI_FLOWGAIN).val = CStr(CInt(lblCaliNewGainA.Text))
         End If
     End Sub
 
@@ -554,10 +554,10 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub btnCalW47A_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCaliW47A.Click
-        mCmdRequest(18).id = "A"
+        mCmdRequest(REQRS_CALI_AVERAGING).id = "A"
         ' The pressure count goes in the upper byte and the flow count in the lower byte, matching
         ' Read_Reg47. Example: pressure 4 and flow 10 give 4 * 256 + 10 = 1034.
-        mCmdRequest(18).val = CStr((CLng(nudCaliAvePressA.Value) << 8) + nudCaliAveFlowA.Value)
+        mCmdRequest(REQRS_CALI_AVERAGING).val = CStr((CLng(nudCaliAvePressA.Value) << 8) + nudCaliAveFlowA.Value)
     End Sub
 
     Private Sub btnCalAveMinA_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCaliAveMinA.Click
@@ -603,7 +603,7 @@ Partial Public Class frmMain
             If txtCaliFlowNC.Text <> "" Then
                 If IsNumeric(txtCaliFlowNC.Text) Then
                     mCmdRequest(REQRS_CALI_SETPT).id = "C"
-                    mCmdRequest(REQRS_CALI_SETPT).val = CStr(CDbl(txtCaliFlowNC.Text) * 64000 / CDbl(lblCaliFSC.Text))
+                    mCmdRequest(REQRS_CALI_SETPT).val = CStr(CDbl(txtCaliFlowNC.Text) * SETPOINT_GAIN_FS / CDbl(lblCaliFSC.Text))
                 End If
             End If
         Else

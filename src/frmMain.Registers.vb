@@ -341,31 +341,31 @@ Partial Public Class frmMain
 
         ' Firmware 6 and up report per-unit labels. Codes 1 to 254 are used directly, while 0 or
         ' &HFF fall back to the register 45 tables.
-        If 6.0 <= _modelInfo.SoftVerMajor Then
-            Read_UnitLabel(_id, 2, unitPress, unitFSFlow)
+        If FUNC6V_ENABLE_VER <= _modelInfo.SoftVerMajor Then
+            Read_UnitLabel(_id, UNITLABEL_PRESSURE, unitPress, unitFSFlow)
             If 0 < unitPress AndAlso unitPress < &HFF Then
-                Read_UnitLabel(_id, 2, reg45_1, unitFSFlow)
+                Read_UnitLabel(_id, UNITLABEL_PRESSURE, reg45_1, unitFSFlow)
                 ' The suffix from register 38 is appended to the pressure label in both branches.
                 _modelInfo.LabelPress = CStr(mHTUnitsPress(unitPress) & mHTLabelPressOfs(reg43_1))
                 _modelInfo.UFSPress = unitFSFlow
             Else
                 _modelInfo.LabelPress = CStr(mHTLabelPress(reg45_1) & mHTLabelPressOfs(reg43_1))
             End If
-            Read_UnitLabel(_id, 3, unitTemp, unitFSFlow)
+            Read_UnitLabel(_id, UNITLABEL_TEMPERATURE, unitTemp, unitFSFlow)
             If 0 < unitTemp AndAlso unitTemp < &HFF Then
                 _modelInfo.LabelTemp = CStr(mHTUnitsTemp(unitTemp))
                 _modelInfo.UFSTemp = unitFSFlow
             Else
                 _modelInfo.LabelTemp = CStr(mHTLabelTemp(reg45_2))
             End If
-            Read_UnitLabel(_id, 4, unitVolume, unitFSFlow)
+            Read_UnitLabel(_id, UNITLABEL_VOLUME, unitVolume, unitFSFlow)
             If 0 < unitVolume AndAlso unitVolume < &HFF Then
                 _modelInfo.LabelVolume = CStr(mHTUnitsVolume(unitVolume))
                 _modelInfo.UFSVolume = unitFSFlow
             Else
                 _modelInfo.LabelVolume = CStr(mHTLabelVolume(reg74_2))
             End If
-            Read_UnitLabel(_id, 5, unitMass, unitFSFlow)
+            Read_UnitLabel(_id, UNITLABEL_MASSFLOW, unitMass, unitFSFlow)
             If 0 < unitMass AndAlso unitMass < &HFF Then
                 _modelInfo.LabelMass = CStr(mHTUnitsMass(unitMass))
                 _modelInfo.UFSMass = unitFSFlow
@@ -387,12 +387,11 @@ Partial Public Class frmMain
     ''' below nothing is sent and the result is False.
     ''' </summary>
     Private Function Write_SetPt(ByVal _id As String, ByVal _setpt As Double, ByVal _fs As Double, Optional ByRef _reply As String = "") As Boolean
-        Dim SETDIGITS As Double = 64000.0
         Dim MAX_SETDIGITS As Double = 65535.0
         Dim flag As Boolean = False
 
         If 0 < _fs Then
-            Dim tempData As Integer = CInt(_setpt * SETDIGITS / _fs)
+            Dim tempData As Integer = CInt(_setpt * SETPOINT_GAIN_FS / _fs)
             If MAX_SETDIGITS < tempData Then tempData = CInt(MAX_SETDIGITS)
             flag = mSerialPort.WriteCommand(_id, tempData.ToString(), _reply)
         End If

@@ -293,7 +293,7 @@ Partial Public Class frmMain
             ' Name starts equal to the ID. LoadSettings may replace it later with a saved name.
             dgvMonitor1("ColumnName", intIndex).Value = mNameID(intIndex)
 
-            SetLogStatus(intIndex, "停止")
+            SetLogStatus(intIndex, COMSTAT_STOP)
 
             'データ初期化
             ResetData(intIndex)
@@ -318,7 +318,7 @@ Partial Public Class frmMain
         ' DGV - 診断情報
         '-------------------------------------------------------------------
         With dgvDiag
-            .RowTemplate.Height = 18
+            .RowTemplate.Height = HEIGHT_DGV_DIAG
             .Rows.Add(MAXROW_DGV_DIAG)
         End With
         dgvDiag.CurrentCell = Nothing
@@ -478,7 +478,7 @@ Partial Public Class frmMain
 
         ' False means no settings file was found and defaults were used, with only row 0 enabled.
         Dim blnResult As Boolean = False
-        Dim strFileName As String = "env_form.dat"
+        Dim strFileName As String = FILETITLE_FORM & FILEEXT_FORM
         Dim strPath As String = ""
         Dim fnt As Font = Nothing
 
@@ -595,7 +595,7 @@ Partial Public Class frmMain
 
         Dim blnResult As Boolean = False
         Dim strPath As String = ""
-        Dim strFileName As String = "env_form.dat"
+        Dim strFileName As String = FILETITLE_FORM & FILEEXT_FORM
 
         strPath = mSettingFolder
 
