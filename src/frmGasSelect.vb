@@ -36,8 +36,8 @@ Public Class frmGasSelect
         cmbSelectGas.Items.Clear()
 
         For ii As Integer = 0 To lastCnt
-            Dim kk As Integer = frmMain.mGasList(sel)(ii)
-            cmbSelectGas.Items.Add(frmMain.mGasTable(kk))
+            Dim gasIndex As Integer = frmMain.mGasList(sel)(ii)
+            cmbSelectGas.Items.Add(frmMain.mGasTable(gasIndex))
         Next ii
     End Sub
 

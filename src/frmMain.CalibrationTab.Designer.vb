@@ -204,25 +204,25 @@ Partial Class frmMain
         '
         'GroupBox7
         '
-        Me.GroupBox7.Controls.Add(Me.rtbCaliHistry)
+        Me.GroupBox7.Controls.Add(Me.rtbCaliHistory)
         Me.GroupBox7.Location = New System.Drawing.Point(234, 180)
         Me.GroupBox7.Name = "GroupBox7"
         Me.GroupBox7.Size = New System.Drawing.Size(220, 222)
         Me.GroupBox7.TabIndex = 14
         Me.GroupBox7.TabStop = False
         '
-        'rtbCaliHistry
+        'rtbCaliHistory
         '
-        Me.rtbCaliHistry.BackColor = System.Drawing.Color.White
-        Me.rtbCaliHistry.BorderStyle = System.Windows.Forms.BorderStyle.None
-        Me.rtbCaliHistry.ForeColor = System.Drawing.Color.Black
-        Me.rtbCaliHistry.Location = New System.Drawing.Point(6, 12)
-        Me.rtbCaliHistry.Name = "rtbCaliHistry"
-        Me.rtbCaliHistry.ReadOnly = True
-        Me.rtbCaliHistry.ScrollBars = System.Windows.Forms.RichTextBoxScrollBars.ForcedVertical
-        Me.rtbCaliHistry.Size = New System.Drawing.Size(208, 204)
-        Me.rtbCaliHistry.TabIndex = 509
-        Me.rtbCaliHistry.Text = ""
+        Me.rtbCaliHistory.BackColor = System.Drawing.Color.White
+        Me.rtbCaliHistory.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.rtbCaliHistory.ForeColor = System.Drawing.Color.Black
+        Me.rtbCaliHistory.Location = New System.Drawing.Point(6, 12)
+        Me.rtbCaliHistory.Name = "rtbCaliHistory"
+        Me.rtbCaliHistory.ReadOnly = True
+        Me.rtbCaliHistory.ScrollBars = System.Windows.Forms.RichTextBoxScrollBars.ForcedVertical
+        Me.rtbCaliHistory.Size = New System.Drawing.Size(208, 204)
+        Me.rtbCaliHistory.TabIndex = 509
+        Me.rtbCaliHistory.Text = ""
         '
         'GroupBox4
         '
@@ -802,7 +802,7 @@ Partial Class frmMain
         Me.grbFlowLinearity.Controls.Add(Me.Button6)
         Me.grbFlowLinearity.Controls.Add(Me.lblCalReg43)
         Me.grbFlowLinearity.Controls.Add(Me.nudCaliLinearGainA)
-        Me.grbFlowLinearity.Controls.Add(Me.dgvCaliRegister)
+        Me.grbFlowLinearity.Controls.Add(Me.btnCaliW43A)
         Me.grbFlowLinearity.Location = New System.Drawing.Point(700, 180)
         Me.grbFlowLinearity.Name = "grbFlowLinearity"
         Me.grbFlowLinearity.Size = New System.Drawing.Size(292, 51)
@@ -838,14 +838,14 @@ Partial Class frmMain
         Me.nudCaliLinearGainA.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.nudCaliLinearGainA.Value = New Decimal(New Integer() {32768, 0, 0, 0})
         '
-        'dgvCaliRegister
+        'btnCaliW43A
         '
-        Me.dgvCaliRegister.Location = New System.Drawing.Point(198, 19)
-        Me.dgvCaliRegister.Name = "dgvCaliRegister"
-        Me.dgvCaliRegister.Size = New System.Drawing.Size(80, 26)
-        Me.dgvCaliRegister.TabIndex = 528
-        Me.dgvCaliRegister.Text = "Write"
-        Me.dgvCaliRegister.UseVisualStyleBackColor = True
+        Me.btnCaliW43A.Location = New System.Drawing.Point(198, 19)
+        Me.btnCaliW43A.Name = "btnCaliW43A"
+        Me.btnCaliW43A.Size = New System.Drawing.Size(80, 26)
+        Me.btnCaliW43A.TabIndex = 528
+        Me.btnCaliW43A.Text = "Write"
+        Me.btnCaliW43A.UseVisualStyleBackColor = True
         '
         'grbFlowGain
         '
@@ -860,7 +860,7 @@ Partial Class frmMain
         Me.grbFlowGain.Controls.Add(Me.txtCaliCurrDispA)
         Me.grbFlowGain.Controls.Add(Me.txtCaliActualFlowB)
         Me.grbFlowGain.Controls.Add(Me.btnCaliW26A)
-        Me.grbFlowGain.Controls.Add(Me.btnCalCaliclate)
+        Me.grbFlowGain.Controls.Add(Me.btnCaliCalculate)
         Me.grbFlowGain.Controls.Add(Me.btnCaliGetAll)
         Me.grbFlowGain.Location = New System.Drawing.Point(700, 3)
         Me.grbFlowGain.Name = "grbFlowGain"
@@ -966,14 +966,14 @@ Partial Class frmMain
         Me.btnCaliW26A.Text = "Write"
         Me.btnCaliW26A.UseVisualStyleBackColor = True
         '
-        'btnCalCaliclate
+        'btnCaliCalculate
         '
-        Me.btnCalCaliclate.Location = New System.Drawing.Point(198, 102)
-        Me.btnCalCaliclate.Name = "btnCalCaliclate"
-        Me.btnCalCaliclate.Size = New System.Drawing.Size(80, 26)
-        Me.btnCalCaliclate.TabIndex = 525
-        Me.btnCalCaliclate.Text = "Calclate"
-        Me.btnCalCaliclate.UseVisualStyleBackColor = True
+        Me.btnCaliCalculate.Location = New System.Drawing.Point(198, 102)
+        Me.btnCaliCalculate.Name = "btnCaliCalculate"
+        Me.btnCaliCalculate.Size = New System.Drawing.Size(80, 26)
+        Me.btnCaliCalculate.TabIndex = 525
+        Me.btnCaliCalculate.Text = "Calclate"
+        Me.btnCaliCalculate.UseVisualStyleBackColor = True
         '
         'btnCaliGetAll
         '

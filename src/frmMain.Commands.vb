@@ -110,7 +110,7 @@ Partial Public Class frmMain
     Private Sub btnUserSetptAuto1Start_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnUserSetptAuto1Start.Click
         btnUserSetptAuto1Start_Click_Sub()
     End Sub
-    Private Sub btnDrawSetptAuto1Start_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSetptAuto1Start.Click
+    Private Sub btnSetptAuto1Start_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSetptAuto1Start.Click
         btnUserSetptAuto1Start_Click_Sub()
     End Sub
     Private Sub btnUserSetptAuto1Start_Click_Sub()
@@ -207,7 +207,7 @@ Partial Public Class frmMain
 
         If _start = True Then
             ' Starting sends step 0's setpoint right away. Later steps are sent from
-            ' UserSetpuAuto.
+            ' UserSetptAuto.
             mCmdRequest(REQRS_USER_SETPT).id = CType(cmbUserUnitID1.SelectedItem, String)
             mCmdRequest(REQRS_USER_SETPT).val = mAutoSetpt(0).SetPoint.Text
             mAutoSetpt(0).SetPtNumber.BackColor = Color.Aquamarine
@@ -218,7 +218,7 @@ Partial Public Class frmMain
     '   module      : User_SetptAuto
     '   make date   :     1/2/2012
     '--------------------------------------------------------------------------
-    Private Sub UserSetpuAuto()
+    Private Sub UserSetptAuto()
         Dim _TimeNow As Date = Date.Now
         Dim _setpt As String = CStr(0)
         Dim _setptIndex As Integer = mAutoSetptIndex
@@ -412,14 +412,14 @@ Partial Public Class frmMain
 
     Private Sub Set_FlowAve(ByVal _id As String, ByVal _val As String)
         Dim _flowAve As Integer = CType(_val, Integer)
-        Dim _maxFlowAve As Integer
+        Dim _read_flowAve As Integer
         Dim _pressAve As Integer
 
         Try
             ' Register 47 holds two values, so it is read first and the current pressure averaging
             ' is written back with the new flow averaging.
             ' Without the current value the write would set the other averaging to 1, so it is skipped.
-            If Read_Reg47(_id, _maxFlowAve, _pressAve, "") Then Write_Reg47(_id, _flowAve, _pressAve, "")
+            If Read_Reg47(_id, _read_flowAve, _pressAve, "") Then Write_Reg47(_id, _flowAve, _pressAve, "")
         Catch ex As Exception
             ShowWarningMessage(ex, Me.Name, "Set_FlowAve")
         End Try
@@ -427,12 +427,12 @@ Partial Public Class frmMain
     End Sub
     Private Sub Set_PressAve(ByVal _id As String, ByVal _val As String)
         Dim _pressAve As Integer = CType(_val, Integer)
-        Dim _maxFlowAve As Integer
+        Dim _read_flowAve As Integer
         Dim _read_pressAve As Integer
         Try
             ' Keeps the first value read from register 47 and replaces only the pressure
             ' averaging.
-            If Read_Reg47(_id, _maxFlowAve, _read_pressAve, "") Then Write_Reg47(_id, _maxFlowAve, _pressAve, "")
+            If Read_Reg47(_id, _read_flowAve, _read_pressAve, "") Then Write_Reg47(_id, _read_flowAve, _pressAve, "")
         Catch ex As Exception
             ShowWarningMessage(ex, Me.Name, "Set_PressAve")
         End Try

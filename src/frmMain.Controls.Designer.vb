@@ -42,7 +42,7 @@ Partial Class frmMain
     Friend WithEvents btnCaliSend As System.Windows.Forms.Button
     Friend WithEvents grpCali2 As System.Windows.Forms.GroupBox
     Friend WithEvents lblCalReg43 As System.Windows.Forms.Label
-    Friend WithEvents dgvCaliRegister As System.Windows.Forms.Button
+    Friend WithEvents btnCaliW43A As System.Windows.Forms.Button
     Friend WithEvents dgvDiag As System.Windows.Forms.DataGridView
     Friend WithEvents txtDiagCmd As System.Windows.Forms.TextBox
     Friend WithEvents lblDiagReg As System.Windows.Forms.Label
@@ -69,7 +69,7 @@ Partial Class frmMain
     Friend WithEvents Label36 As System.Windows.Forms.Label
     Friend WithEvents Label32 As System.Windows.Forms.Label
     Friend WithEvents Label31 As System.Windows.Forms.Label
-    Friend WithEvents rtbCaliHistry As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbCaliHistory As System.Windows.Forms.RichTextBox
     Friend WithEvents btnCaliClear As System.Windows.Forms.Button
     Friend WithEvents lblCaliVolumeA As System.Windows.Forms.Label
     Friend WithEvents lblCaliMassA As System.Windows.Forms.Label
@@ -95,7 +95,7 @@ Partial Class frmMain
     Friend WithEvents txtCaliCurrDispA As System.Windows.Forms.TextBox
     Friend WithEvents txtCaliActualFlowB As System.Windows.Forms.TextBox
     Friend WithEvents btnCaliW26A As System.Windows.Forms.Button
-    Friend WithEvents btnCalCaliclate As System.Windows.Forms.Button
+    Friend WithEvents btnCaliCalculate As System.Windows.Forms.Button
     Friend WithEvents nudCaliAvePressA As System.Windows.Forms.NumericUpDown
     Friend WithEvents nudCaliAveFlowA As System.Windows.Forms.NumericUpDown
     Friend WithEvents Label43 As System.Windows.Forms.Label

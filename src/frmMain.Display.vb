@@ -1,87 +1,87 @@
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-#Region "Displey Data"
+#Region "Display Data"
     ''' <summary>
     ''' Parses one reply into its grid row and mirrors that row into every user panel showing the
     ''' unit and into the calibration labels for A, B and C. Returns the row, or -1 when the reply
     ''' is not for _unitId or has fewer than five fields (mass models) or four (volume models).
     ''' </summary>
     Private Function DisplayData(_recv As String, _unitId As String, _type As String) As Integer
-        Dim strDev As Integer
+        Dim iIdx As Integer
         Dim dblTot As Double = 0.0
         Dim dblDispRangeMax() As Double = {1, 0.1, 0.01, 0.001, 0.0001, 0.00001, 0.000001}
 
         Select Case _type
             Case "M", "MC", "MCR", "MB"
-                strDev = CInt(DisplayDataM(_recv, _unitId, dblTot))
+                iIdx = CInt(DisplayDataM(_recv, _unitId, dblTot))
             Case "L", "LC", "LCR", "LB"
-                strDev = CInt(DisplayDataL(_recv, _unitId, dblTot))
+                iIdx = CInt(DisplayDataL(_recv, _unitId, dblTot))
             ' Model types not listed above are parsed in the mass format.
             Case Else
-                strDev = CInt(DisplayDataM(_recv, _unitId, dblTot))
+                iIdx = CInt(DisplayDataM(_recv, _unitId, dblTot))
         End Select
 
         ' Labels are updated only when a row was filled, so a reply for another unit leaves them
         ' as they were.
-        If Not strDev = -1 Then
+        If Not iIdx = -1 Then
 
             If cmbUserUnitID1.SelectedItem = _unitId Then
-                lblUserVolume1.Text = CStr(dgvMonitor1("ColumnDisp2", strDev).Value)
-                lblUserPress1.Text = CStr(dgvMonitor1("ColumnDisp3", strDev).Value)
-                lblUserTemp1.Text = CStr(dgvMonitor1("ColumnDisp4", strDev).Value)
-                Dim tmp As String = CStr(dgvMonitor1("ColumnSetpt", strDev).Value)
+                lblUserVolume1.Text = CStr(dgvMonitor1("ColumnDisp2", iIdx).Value)
+                lblUserPress1.Text = CStr(dgvMonitor1("ColumnDisp3", iIdx).Value)
+                lblUserTemp1.Text = CStr(dgvMonitor1("ColumnDisp4", iIdx).Value)
+                Dim tmp As String = CStr(dgvMonitor1("ColumnSetpt", iIdx).Value)
                 lblUserSetpt1.Text = tmp
                 lblUserTotal1.Text = CStr(dblTot)
-                lblGas1.Text = CStr(dgvMonitor1("ColumnGas", strDev).Value)
+                lblGas1.Text = CStr(dgvMonitor1("ColumnGas", iIdx).Value)
             End If
 
             If cmbUserUnitID2.SelectedItem = _unitId Then
-                lblUserVolume2.Text = CStr(dgvMonitor1("ColumnDisp2", strDev).Value)
-                lblUserPress2.Text = CStr(dgvMonitor1("ColumnDisp3", strDev).Value)
-                lblUserTemp2.Text = CStr(dgvMonitor1("ColumnDisp4", strDev).Value)
-                Dim tmp As String = CStr(dgvMonitor1("ColumnSetpt", strDev).Value)
+                lblUserVolume2.Text = CStr(dgvMonitor1("ColumnDisp2", iIdx).Value)
+                lblUserPress2.Text = CStr(dgvMonitor1("ColumnDisp3", iIdx).Value)
+                lblUserTemp2.Text = CStr(dgvMonitor1("ColumnDisp4", iIdx).Value)
+                Dim tmp As String = CStr(dgvMonitor1("ColumnSetpt", iIdx).Value)
                 lblUserSetpt2.Text = tmp
                 lblUserTotal2.Text = CStr(dblTot)
-                lblGas2.Text = CStr(dgvMonitor1("ColumnGas", strDev).Value)
+                lblGas2.Text = CStr(dgvMonitor1("ColumnGas", iIdx).Value)
             End If
 
             If cmbUserUnitID3.SelectedItem = _unitId Then
-                lblUserVolume3.Text = CStr(dgvMonitor1("ColumnDisp2", strDev).Value)
-                lblUserPress3.Text = CStr(dgvMonitor1("ColumnDisp3", strDev).Value)
-                lblUserTemp3.Text = CStr(dgvMonitor1("ColumnDisp4", strDev).Value)
-                Dim tmp As String = CStr(dgvMonitor1("ColumnSetpt", strDev).Value)
+                lblUserVolume3.Text = CStr(dgvMonitor1("ColumnDisp2", iIdx).Value)
+                lblUserPress3.Text = CStr(dgvMonitor1("ColumnDisp3", iIdx).Value)
+                lblUserTemp3.Text = CStr(dgvMonitor1("ColumnDisp4", iIdx).Value)
+                Dim tmp As String = CStr(dgvMonitor1("ColumnSetpt", iIdx).Value)
                 lblUserSetpt3.Text = tmp
                 lblUserTotal3.Text = CStr(dblTot)
-                lblGas3.Text = CStr(dgvMonitor1("ColumnGas", strDev).Value)
+                lblGas3.Text = CStr(dgvMonitor1("ColumnGas", iIdx).Value)
             End If
 
             If _unitId = "A" Then
-                lblCaliMassA.Text = CStr(dgvMonitor1("ColumnDisp1", strDev).Value)
-                lblCaliVolumeA.Text = CStr(dgvMonitor1("ColumnDisp2", strDev).Value)
-                lblCaliPressA.Text = CStr(dgvMonitor1("ColumnDisp3", strDev).Value)
-                lblCaliTempA.Text = CStr(dgvMonitor1("ColumnDisp4", strDev).Value)
-                lblCaliSetptA.Text = CStr(dgvMonitor1("ColumnSetpt", strDev).Value)
+                lblCaliMassA.Text = CStr(dgvMonitor1("ColumnDisp1", iIdx).Value)
+                lblCaliVolumeA.Text = CStr(dgvMonitor1("ColumnDisp2", iIdx).Value)
+                lblCaliPressA.Text = CStr(dgvMonitor1("ColumnDisp3", iIdx).Value)
+                lblCaliTempA.Text = CStr(dgvMonitor1("ColumnDisp4", iIdx).Value)
+                lblCaliSetptA.Text = CStr(dgvMonitor1("ColumnSetpt", iIdx).Value)
                 lblCaliTotalA.Text = CStr(dblTot)
-                lblCaliGasA.Text = CStr(dgvMonitor1("ColumnGas", strDev).Value)
+                lblCaliGasA.Text = CStr(dgvMonitor1("ColumnGas", iIdx).Value)
             ElseIf _unitId = "B" Then
-                lblCaliMassB.Text = CStr(dgvMonitor1("ColumnDisp1", strDev).Value)
-                lblCaliVolumeB.Text = CStr(dgvMonitor1("ColumnDisp2", strDev).Value)
-                lblCaliPressB.Text = CStr(dgvMonitor1("ColumnDisp3", strDev).Value)
-                lblCaliTempB.Text = CStr(dgvMonitor1("ColumnDisp4", strDev).Value)
-                lblCaliGasB.Text = CStr(dgvMonitor1("ColumnGas", strDev).Value)
+                lblCaliMassB.Text = CStr(dgvMonitor1("ColumnDisp1", iIdx).Value)
+                lblCaliVolumeB.Text = CStr(dgvMonitor1("ColumnDisp2", iIdx).Value)
+                lblCaliPressB.Text = CStr(dgvMonitor1("ColumnDisp3", iIdx).Value)
+                lblCaliTempB.Text = CStr(dgvMonitor1("ColumnDisp4", iIdx).Value)
+                lblCaliGasB.Text = CStr(dgvMonitor1("ColumnGas", iIdx).Value)
             ElseIf _unitId = "C" Then
-                lblCaliMassC.Text = CStr(dgvMonitor1("ColumnDisp1", strDev).Value)
-                lblCaliVolumeC.Text = CStr(dgvMonitor1("ColumnDisp2", strDev).Value)
-                lblCaliPressC.Text = CStr(dgvMonitor1("ColumnDisp3", strDev).Value)
-                lblCaliTempC.Text = CStr(dgvMonitor1("ColumnDisp4", strDev).Value)
-                lblCaliSetptC.Text = CStr(dgvMonitor1("ColumnSetpt", strDev).Value)
-                lblCaliGasC.Text = CStr(dgvMonitor1("ColumnGas", strDev).Value)
+                lblCaliMassC.Text = CStr(dgvMonitor1("ColumnDisp1", iIdx).Value)
+                lblCaliVolumeC.Text = CStr(dgvMonitor1("ColumnDisp2", iIdx).Value)
+                lblCaliPressC.Text = CStr(dgvMonitor1("ColumnDisp3", iIdx).Value)
+                lblCaliTempC.Text = CStr(dgvMonitor1("ColumnDisp4", iIdx).Value)
+                lblCaliSetptC.Text = CStr(dgvMonitor1("ColumnSetpt", iIdx).Value)
+                lblCaliGasC.Text = CStr(dgvMonitor1("ColumnGas", iIdx).Value)
             End If
 
         End If
 
-        Return strDev
+        Return iIdx
     End Function
 
     Private Function DisplayDataM(_recv As String, _unitId As String, Optional ByRef _total As Double = 0.0) As Double
@@ -324,7 +324,7 @@ Partial Public Class frmMain
                 ' ArgumentOutOfRangeException.
                 If CDbl(.Maximum) < dblVal Then dblVal = CDbl(.Maximum) _
                 Else If dblVal < CDbl(.Minimum) Then dblVal = CDbl(.Minimum)
-                ' A changed Value raises nudFlow1H_ValueChanged, which pushes the new scale into
+                ' A changed Value raises nudFlowMH_ValueChanged, which pushes the new scale into
                 ' the selected graph and redraws it.
                 .Value = CDec(dblVal)
             End With
@@ -432,7 +432,7 @@ Partial Public Class frmMain
         lblGraGas.Text = CStr(dgvMonitor1("ColumnGas", _index).Value)
     End Sub
 
-    Private Sub nudFlow1H_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nudFlowMH.ValueChanged
+    Private Sub nudFlowMH_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nudFlowMH.ValueChanged
         If -1 < cmbDeviceName.SelectedIndex Then
             Dim iId As Integer = CInt(mHTIndexID(mLogDevicesA(cmbDeviceName.SelectedIndex)))
             ' Only the graph of the device selected in cmbDeviceName receives the new scale.
@@ -441,7 +441,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub nudFlow1L_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nudFlowML.ValueChanged
+    Private Sub nudFlowML_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nudFlowML.ValueChanged
         If -1 < cmbDeviceName.SelectedIndex Then
             Dim iId As Integer = CInt(mHTIndexID(mLogDevicesA(cmbDeviceName.SelectedIndex)))
             mGraphic(iId).ScaleFlow1L = CDbl(CType(sender, NumericUpDown).Value)

@@ -248,14 +248,14 @@ Partial Public Class frmMain
 		'モニタタブ：要求開始ボタンの位置
 		btnRequestStart.Top = mPosi_btnRequestStart.posiT + chSizeH
 		'モニタタブ：アラームリセットボタンの位置
-		btnResetMonitor.Top = mPosi_btnResetAlarm.posiT + chSizeH
+		btnResetMonitor.Top = mPosi_btnResetMonitor.posiT + chSizeH
 		' This reduces to chSizeW > -100. The button follows the right edge until the form is 100
 		' or more pixels narrower than its design width. From then on it stays at its design
 		' position.
-		If (mPosi_btnResetAlarm.posiL - 100 < mPosi_btnResetAlarm.posiL + chSizeW) Then
-			btnResetMonitor.Left = mPosi_btnResetAlarm.posiL + chSizeW
+		If (mPosi_btnResetMonitor.posiL - 100 < mPosi_btnResetMonitor.posiL + chSizeW) Then
+			btnResetMonitor.Left = mPosi_btnResetMonitor.posiL + chSizeW
 		Else
-			btnResetMonitor.Left = mPosi_btnResetAlarm.posiL
+			btnResetMonitor.Left = mPosi_btnResetMonitor.posiL
 		End If
 		'モニタタブ：設定温度１がScサーボの時に表示される自動運転１ボタンの位置
 		btnSetptAuto1Start.Top = mPosi_btnSetptAuto1Start.posiT + chSizeH
@@ -315,7 +315,7 @@ Partial Public Class frmMain
 		nudGraphicZoom.Left = mPosi_nudGraphicZoom.posiL + chPosiW1
 		nudAxisFlow.Left = mPosi_nudAxisFlow.posiL + chPosiW1
 		lblAxisFlow.Left = mPosi_lblAxisFlow.posiL + chPosiW1
-		lblGraMassUnit.Left = mPosi_lblUnit1.posiL + chPosiW1
+		lblGraMassUnit.Left = mPosi_lblGraMassUnit.posiL + chPosiW1
 		nudAxisTime.Left = mPosi_nudAxisTime.posiL + chPosiW1
 		lblAxisTime.Left = mPosi_lblAxisTime.posiL + chPosiW1
 		lblAxisTime2.Left = mPosi_lblAxisTime2.posiL + chPosiW1
@@ -340,7 +340,7 @@ Partial Public Class frmMain
 		btnDiagRead.Top = mPosi_btnDiagRead.posiT + chSizeH
 		btnDiagSave.Top = mPosi_btnDiagSave.posiT + chSizeH
 		'診断ページ：受信内容の位置
-		txtDiagReceived.Top = mPosi_lblDiagReceived.posiT + chSizeH
+		txtDiagReceived.Top = mPosi_txtDiagReceived.posiT + chSizeH
 		'診断ページ：メッセージ入力ラベルとテキストボックスの位置
 		lblDiagReg.Top = mPosi_lblDiagReg.posiT + chSizeH
 		nudDiagReg.Top = mPosi_nudDiagReg.posiT + chSizeH

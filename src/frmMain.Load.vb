@@ -164,7 +164,7 @@ Partial Public Class frmMain
     Private mBlnRequestGraph As Boolean = False
     Private mBlnResetMonitor As Boolean = False
 
-    Private mBlmStopReadRegisterAll As Boolean = False
+    Private mBlnStopReadRegisterAll As Boolean = False
 
     Private Property rtbHistReceive As Object
 
@@ -345,9 +345,8 @@ Partial Public Class frmMain
         Me.mPosi_btnPortOpen.posiT = Me.btnPortOpen.Top
         Me.mPosi_btnRequestStart.posiL = Me.btnRequestStart.Left
         Me.mPosi_btnRequestStart.posiT = Me.btnRequestStart.Top
-        ' The field name differs from the control: this records btnResetMonitor.
-        Me.mPosi_btnResetAlarm.posiL = Me.btnResetMonitor.Left
-        Me.mPosi_btnResetAlarm.posiT = Me.btnResetMonitor.Top
+        Me.mPosi_btnResetMonitor.posiL = Me.btnResetMonitor.Left
+        Me.mPosi_btnResetMonitor.posiT = Me.btnResetMonitor.Top
         Me.mPosi_btnSetptAuto1Start.posiT = Me.btnSetptAuto1Start.Top
         Me.mPosi_btnSetptAuto1Start.posiL = Me.btnSetptAuto1Start.Left
         Me.mPosi_chkGraphClear.posiL = Me.chkGraphClear.Left
@@ -398,31 +397,28 @@ Partial Public Class frmMain
         Me.mPosi_nudAxisFlow.posiL = Me.nudAxisFlow.Left
         Me.mPosi_lblAxisFlow.posiT = Me.lblAxisFlow.Top
         Me.mPosi_lblAxisFlow.posiL = Me.lblAxisFlow.Left
-        ' This records lblGraGas.
-        Me.mPosi_lblSelectGas.posiT = Me.lblGraGas.Top
-        Me.mPosi_lblSelectGas.posiL = Me.lblGraGas.Left
+        Me.mPosi_lblGraGas.posiT = Me.lblGraGas.Top
+        Me.mPosi_lblGraGas.posiL = Me.lblGraGas.Left
         Me.mPosi_nudAxisTime.posiT = Me.nudAxisTime.Top
         Me.mPosi_nudAxisTime.posiL = Me.nudAxisTime.Left
         Me.mPosi_lblAxisTime.posiT = Me.lblAxisTime.Top
         Me.mPosi_lblAxisTime.posiL = Me.lblAxisTime.Left
         Me.mPosi_lblAxisTime2.posiT = Me.lblAxisTime2.Top
         Me.mPosi_lblAxisTime2.posiL = Me.lblAxisTime2.Left
-        ' Unit1 to Unit3 record the mass, pressure and temperature unit labels, in that order.
-        Me.mPosi_lblUnit1.posiT = Me.lblGraMassUnit.Top
-        Me.mPosi_lblUnit1.posiL = Me.lblGraMassUnit.Left
-        Me.mPosi_lblUnit2.posiT = Me.lblGraPressUnit.Top
-        Me.mPosi_lblUnit2.posiL = Me.lblGraPressUnit.Left
-        Me.mPosi_lblUnit3.posiT = Me.lblGraTempUnit.Top
-        Me.mPosi_lblUnit3.posiL = Me.lblGraTempUnit.Left
+        Me.mPosi_lblGraMassUnit.posiT = Me.lblGraMassUnit.Top
+        Me.mPosi_lblGraMassUnit.posiL = Me.lblGraMassUnit.Left
+        Me.mPosi_lblGraPressUnit.posiT = Me.lblGraPressUnit.Top
+        Me.mPosi_lblGraPressUnit.posiL = Me.lblGraPressUnit.Left
+        Me.mPosi_lblGraTempUnit.posiT = Me.lblGraTempUnit.Top
+        Me.mPosi_lblGraTempUnit.posiL = Me.lblGraTempUnit.Left
         Me.mPosi_lblDataCnt.posiT = Me.lblDataCnt.Top
         Me.mPosi_lblDataCnt.posiL = Me.lblDataCnt.Left
         Me.mPosi_lblDataCntLabel.posiT = Me.lblDataCntLabel.Top
         Me.mPosi_lblDataCntLabel.posiL = Me.lblDataCntLabel.Left
         Me.mPosi_txtCaliCommand.posiT = Me.txtCaliCommand.Top
         Me.mPosi_txtCaliCommand.posiL = Me.txtCaliCommand.Left
-        ' This records btnCaliSend.
-        Me.mPosi_btnCaliCommand.posiT = Me.btnCaliSend.Top
-        Me.mPosi_btnCaliCommand.posiL = Me.btnCaliSend.Left
+        Me.mPosi_btnCaliSend.posiT = Me.btnCaliSend.Top
+        Me.mPosi_btnCaliSend.posiL = Me.btnCaliSend.Left
         Me.mPosi_cmbDiagUnit.posiT = Me.cmbDiagUnit.Top
         Me.mPosi_cmbDiagUnit.posiL = Me.cmbDiagUnit.Left
         Me.mPosi_btnDiagRead.posiT = Me.btnDiagRead.Top
@@ -437,9 +433,8 @@ Partial Public Class frmMain
         Me.mPosi_txtDiagCmd.posiL = Me.txtDiagCmd.Left
         Me.mPosi_btnDiagWrite.posiT = Me.btnDiagWrite.Top
         Me.mPosi_btnDiagWrite.posiL = Me.btnDiagWrite.Left
-        ' This records the text box txtDiagReceived, not a label.
-        Me.mPosi_lblDiagReceived.posiT = Me.txtDiagReceived.Top
-        Me.mPosi_lblDiagReceived.posiL = Me.txtDiagReceived.Left
+        Me.mPosi_txtDiagReceived.posiT = Me.txtDiagReceived.Top
+        Me.mPosi_txtDiagReceived.posiL = Me.txtDiagReceived.Left
         Me.mPosi_dtpLogStart.posiT = Me.dtpLogStart.Top
         Me.mPosi_dtpLogStart.posiL = Me.dtpLogStart.Left
         Me.mPosi_dtpLogTerm.posiT = Me.dtpLogTerm.Top

@@ -59,22 +59,22 @@ Partial Public Class frmMain
     '----------------------------------
     ' 顯示History
     '----------------------------------
-    Private Sub dispHistry(ByVal _text As String)
-        rtbCaliHistry.Text += _text & vbCrLf
+    Private Sub dispHistory(ByVal _text As String)
+        rtbCaliHistory.Text += _text & vbCrLf
         ' MaxLength is beyond the text length, so the caret is placed at the end and the following
         ' scroll shows the newest line.
-        rtbCaliHistry.SelectionStart = rtbCaliHistry.MaxLength
-        rtbCaliHistry.Focus()
-        rtbCaliHistry.ScrollToCaret()
+        rtbCaliHistory.SelectionStart = rtbCaliHistory.MaxLength
+        rtbCaliHistory.Focus()
+        rtbCaliHistory.ScrollToCaret()
     End Sub
 
     '--- Clear History.
     Private Sub btnCaliClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCaliClear.Click
-        rtbCaliHistry.Clear()
+        rtbCaliHistory.Clear()
     End Sub
 
     '--- [2016/11/30]
-    Private Sub ckhReceiveLog_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkReceiveLog.CheckedChanged
+    Private Sub chkReceiveLog_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkReceiveLog.CheckedChanged
         rtbReceiveLog.Enabled = chkReceiveLog.Checked
         rtbReceiveLog.Visible = chkReceiveLog.Checked
     End Sub

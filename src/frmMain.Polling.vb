@@ -22,14 +22,14 @@ Partial Public Class frmMain
     ' 備考：
     Private Sub SetLogTerm(Optional ByVal _passMin As Integer = 0)
         Dim strValueLogTerm As String           '表示文字列
-        Dim X As Integer
+        Dim intLogMethod As Integer
         Dim dtToday As Date
 
         ' Any method other than 1 shows elapsed against total minutes, e.g. "12 / 60分". Method 1
         ' shows the daily window cut to hours and minutes, e.g. "08:30:00" and "17:00:00" give
         ' "08:30-17:00".
-        X = mDataLog(0).LogMethod
-        If clsDataLog.LOGMETHOD_PERIOD <> X Then
+        intLogMethod = mDataLog(0).LogMethod
+        If clsDataLog.LOGMETHOD_PERIOD <> intLogMethod Then
             strValueLogTerm = CStr(_passMin) & " / " & mDataLog(0).LogMinutes.ToString() & "分"
         Else
             dtToday = Date.Now
@@ -44,7 +44,7 @@ Partial Public Class frmMain
 
     '------------------------
     'User Interface イベント関数
-    Private Sub btnResetAlarm_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnResetMonitor.Click
+    Private Sub btnResetMonitor_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnResetMonitor.Click
 
         ' With a request cycle above 100 ms, or when not monitoring, the reset runs at once;
         ' otherwise LogRun does it between polls. Example: a 50 ms cycle while monitoring defers it.
@@ -53,7 +53,7 @@ Partial Public Class frmMain
         Else
             mBlnResetMonitor = True
         End If
-        mBlmStopReadRegisterAll = True
+        mBlnStopReadRegisterAll = True
     End Sub
 
     '------------------------
@@ -482,7 +482,7 @@ Partial Public Class frmMain
         blnTopDraw = False
         blnTopRegister = False
         uiDebug = False
-        Dim strIdOld As String
+        Dim strId As String
         Dim UnitInfo As New clsUnit
         Dim blnLogTerm As Boolean = False   ' whether the last check found the run inside its window
         ' Moves the cursor to the next device. Wrapping back to 0 marks one full round over the
@@ -540,18 +540,18 @@ Partial Public Class frmMain
                     blnLogTerm = CheckLogRun()
                     If blnLogTerm Then
                         ' 機能：ログデバイスチェックボックスがOnで、時間条件が満足されたときの処理
-                        strIdOld = mNameID(indexId)
-                        UnitInfo = mHTUnitInfo(strIdOld)
+                        strId = mNameID(indexId)
+                        UnitInfo = mHTUnitInfo(strId)
                         ' A SerialNum of 0 is set for every checked device in GetLogDevices. It
                         ' forces the model info to be read before the first data poll.
                         If UnitInfo.SerialNum = 0 Then
                             ' リビジョンアップの判定
-                            If Get_ModelInfo(UnitInfo, strIdOld) Then
-                                mHTUnitInfo(strIdOld) = UnitInfo
+                            If Get_ModelInfo(UnitInfo, strId) Then
+                                mHTUnitInfo(strId) = UnitInfo
                                 mDataLog(indexId).DeviceSerial = UnitInfo.SerialNum
                                 Get_Fluid(indexId, UnitInfo.ModelType, UnitInfo.SoftVerMajor)
                             Else
-                                mHTUnitInfo(strIdOld) = UnitInfo
+                                mHTUnitInfo(strId) = UnitInfo
                                 SetLogStatus(indexId, COMSTAT_NOREPLY)  '応答なし
                             End If
                         ElseIf UnitInfo.SerialNum = -1 Then
@@ -565,7 +565,7 @@ Partial Public Class frmMain
                                 ' 非該当
                                 Get_Data(indexId, UnitInfo.ModelType)
                                 'ユーザー画面のオートセットポイント画面処理
-                                UserSetpuAuto()
+                                UserSetptAuto()
                                 nextDevice()
 
                                 ShowDebug()
@@ -782,7 +782,7 @@ Partial Public Class frmMain
     Private Function Get_Fluid(ByVal _index As Integer, ByVal _type As String, Optional ByVal _ver As Integer = FUNC6V_ENABLE_VER) As Boolean
         Dim blnResult As Boolean
         Dim intGasNo As Integer
-        Dim strValue2 As Double
+        Dim dblZeroBand As Double
         Dim strAllDisplay As String
 
         blnResult = False
@@ -800,7 +800,7 @@ Partial Public Class frmMain
 
                     Else
                         ' 通常コマンド
-                        blnResult = Read_Reg46(mNameID(_index), strValue2, intGasNo, "")    '0x07E（3.5/4.3)
+                        blnResult = Read_Reg46(mNameID(_index), dblZeroBand, intGasNo, "")    '0x07E（3.5/4.3)
 
                     End If
                     If blnResult Then

@@ -169,12 +169,11 @@ Partial Public Class frmMain
         Dim _msg As String = ""
         Dim _start_reg As Integer
         Dim _end_reg As Integer
-        Dim _m_matka As String = ""
-        Dim _m_matkaVal As Integer
+        Dim _softVer As String = ""
 
         If Not IsPortOpen() Then Exit Sub
         ' A monitor reset while no scan runs must not stop this one.
-        mBlmStopReadRegisterAll = False
+        mBlnStopReadRegisterAll = False
 
         Try
             ClearDgvDiag(MAX_REGISTER)
@@ -190,11 +189,11 @@ Partial Public Class frmMain
                         dgvDiag(mDgvDiagColumnReg, mDgvDiagRow).Style.ForeColor = Color.Black
                         dgvDiag(mDgvDiagColumnVal, mDgvDiagRow).Style.ForeColor = Color.Blue
                     End If
-                    Dim _tmp As Integer
+                    Dim _verMajor As Integer
                     ' The register range follows the firmware major version: 8 reads 5 to 201,
                     ' other versions read 5 to 153, and an unreadable version reads 8 to 79.
-                    If Read_SoftVer(CStr(cmbDiagUnit.SelectedItem), _m_matka, _tmp) Then
-                        Select Case _tmp
+                    If Read_SoftVer(CStr(cmbDiagUnit.SelectedItem), _softVer, _verMajor) Then
+                        Select Case _verMajor
                             Case 6, 7
                                 _start_reg = 5
                                 _end_reg = 153
@@ -217,7 +216,7 @@ Partial Public Class frmMain
                             If Not IsPortOpen() Then
                                 ' A closed port sets the stop flag, so the outer loop ends after
                                 ' this register.
-                                mBlmStopReadRegisterAll = True
+                                mBlnStopReadRegisterAll = True
                                 Exit For
                             End If
                             _returnOK = mSerialPort.ReadReg(CStr(cmbDiagUnit.SelectedItem), _reg.ToString, _txtReceived)
@@ -246,7 +245,7 @@ Partial Public Class frmMain
                                 End If
                             End If
                             ' This lets other handlers run during the scan, including any that set
-                            ' mBlmStopReadRegisterAll.
+                            ' mBlnStopReadRegisterAll.
                             System.Windows.Forms.Application.DoEvents()
                         Next
                         'Table View R0 ～ R127
@@ -256,7 +255,7 @@ Partial Public Class frmMain
                         ' This is cleared so that a value from the previous register cannot count
                         ' as a matching repeat.
                         _lastVal = ""
-                        If mBlmStopReadRegisterAll Then
+                        If mBlnStopReadRegisterAll Then
                             _msg = "読み込みを中止しました。"
                             Exit For
                         ElseIf _noResponse Then
@@ -273,7 +272,7 @@ Partial Public Class frmMain
         End Try
         ' The stop flag is reset after every scan, including one that threw, so the next scan can
         ' run.
-        mBlmStopReadRegisterAll = False
+        mBlnStopReadRegisterAll = False
     End Sub
 
     'DGVDiag Cell change for read and write reg.
@@ -456,7 +455,7 @@ Partial Public Class frmMain
         mCmdRequest(REQRS_CALI_RD_FLOWGAIN).val = ""
     End Sub
 
-    Private Sub btnCalCalclate_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCalCaliclate.Click
+    Private Sub btnCaliCalculate_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCaliCalculate.Click
         Dim _actualFlow As Double = 0
         Dim _dispFlow As Double = 0
         Dim _currGain As Double = 0
@@ -542,8 +541,7 @@ Partial Public Class frmMain
     End Sub
 
     '直線性の補正値上書き
-    Private Sub btnCaliW43A_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvCaliRegister.Click
-        ' dgvCaliRegister is the Write button of the linearity group.
+    Private Sub btnCaliW43A_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCaliW43A.Click
         mCmdRequest(REQRS_CALI_LINEARITY).id = "A"
         mCmdRequest(REQRS_CALI_LINEARITY).val = CStr(nudCaliLinearGainA.Value)
     End Sub
@@ -621,7 +619,7 @@ Partial Public Class frmMain
             ' Only Enter with no modifier sends the typed command.
             If e.KeyData = Keys.Enter Then
                 _returnOK = mSerialPort.WriteCommand("", txtCaliCommand.Text, _txtReceived)
-                dispHistry(_txtReceived)
+                dispHistory(_txtReceived)
                 txtCaliCommand.Focus()
             End If
         Catch ex As Exception
@@ -637,7 +635,7 @@ Partial Public Class frmMain
 
         Try
             _returnOK = mSerialPort.WriteCommand("", txtCaliCommand.Text, _txtReceived)
-            dispHistry(_txtReceived)
+            dispHistory(_txtReceived)
             btnCaliSend.Focus()
         Catch ex As Exception
             ShowWarningMessage(ex, Me.Name, "btnCaliSend_Click")

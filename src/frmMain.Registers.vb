@@ -11,7 +11,7 @@ Partial Public Class frmMain
         Dim unitInfo As clsUnit = mHTUnitInfo.Item(_id)
         ' These are setpoint step sizes indexed by FSFlowDP, so one click changes the last shown
         ' digit. For example, DP 2 gives 0.01.
-        Dim zeroBand() As Double = {1.0, 0.1, 0.01, 0.001, 0.0001, 0.00001, 0.000001}
+        Dim setptStep() As Double = {1.0, 0.1, 0.01, 0.001, 0.0001, 0.00001, 0.000001}
         Read_Reg46(_id, unitInfo.ZeroBand, unitInfo.GasIndex)
 
         Select Case _ch
@@ -73,20 +73,20 @@ Partial Public Class frmMain
                 lblUserScale1.Text = CStr(unitInfo.FSFlow) & unitInfo.FSFlowUnit
                 lblUserSetptCap1.Text = "SETPT(" & unitInfo.FSFlowUnit & ")"
                 nudUserSetpt1.DecimalPlaces = unitInfo.FSFlowDP
-                nudUserSetpt1.Increment = zeroBand(unitInfo.FSFlowDP)
+                nudUserSetpt1.Increment = setptStep(unitInfo.FSFlowDP)
                 ' The setpoint is cleared because its scale and decimal places have just changed.
                 nudUserSetpt1.Value = 0
             Case "2"
                 lblUserScale2.Text = CStr(unitInfo.FSFlow) & unitInfo.FSFlowUnit
                 lblUserSetptCap2.Text = "SETPT(" & unitInfo.FSFlowUnit & ")"
                 nudUserSetpt2.DecimalPlaces = unitInfo.FSFlowDP
-                nudUserSetpt2.Increment = zeroBand(unitInfo.FSFlowDP)
+                nudUserSetpt2.Increment = setptStep(unitInfo.FSFlowDP)
                 nudUserSetpt2.Value = 0
             Case "3"
                 lblUserScale3.Text = CStr(unitInfo.FSFlow) & unitInfo.FSFlowUnit
                 lblUserSetptCap3.Text = "SETPT(" & unitInfo.FSFlowUnit & ")"
                 nudUserSetpt3.DecimalPlaces = unitInfo.FSFlowDP
-                nudUserSetpt3.Increment = zeroBand(unitInfo.FSFlowDP)
+                nudUserSetpt3.Increment = setptStep(unitInfo.FSFlowDP)
                 nudUserSetpt3.Value = 0
         End Select
 
@@ -111,7 +111,7 @@ Partial Public Class frmMain
         ' Values above 65535 are sent as 65535.
         If 65535 < _setpt Then _setpt = &HFFFF
         mSerialPort.WriteCommand(_id, CStr(_setpt), reply)
-        dispHistry(reply)
+        dispHistory(reply)
     End Sub
 
     Private Sub Set_Cali_FlowGain(ByVal _id As String, ByVal _val As String)
@@ -119,29 +119,29 @@ Partial Public Class frmMain
         ' This uses the same register as Get_Cali_FlowGain reads, so keep the two in step.
         ' Non-numeric text makes CInt throw before anything is sent.
         Write_RegN(_id, 26, CInt(_val), reply)
-        dispHistry(reply)
+        dispHistory(reply)
     End Sub
     Private Sub Set_Cali_Linearity(ByVal _id As String, ByVal _val As String)
         Dim reply As String = ""
         Write_RegN(_id, 43, CInt(_val), reply)
-        dispHistry(reply)
+        dispHistory(reply)
     End Sub
     Private Sub Set_Cali_Averaging(ByVal _id As String, ByVal _val As String)
         Dim reply As String = ""
         Write_RegN(_id, 47, CInt(_val), reply)
-        dispHistry(reply)
+        dispHistory(reply)
     End Sub
     Private Sub Set_Cali_PressOffset(ByVal _id As String, ByVal _val As String)
         Dim reply As String = ""
         Write_RegN(_id, 33, CInt(_val), reply)
-        dispHistry(reply)
+        dispHistory(reply)
     End Sub
 
     Private Sub Get_Cali_FlowGain(ByVal _id As String)
         Dim reply As String = ""
         Dim val As Integer
         Read_RegN(_id, 26, val, reply)
-        dispHistry(reply)
+        dispHistory(reply)
         txtCaliCurrGainA.Text = CStr(val)
         ' The current displayed flows are copied as starting values for the gain calculation.
         txtCaliActualFlowB.Text = lblCaliMassA.Text
@@ -151,7 +151,7 @@ Partial Public Class frmMain
         Dim reply As String = ""
         Dim val As Integer
         Read_RegN(_id, 43, val, reply)
-        dispHistry(reply)
+        dispHistory(reply)
         ' NumericUpDown.Value throws when the read value lies outside Minimum/Maximum.
         nudCaliLinearGainA.Value = val
     End Sub
@@ -159,7 +159,7 @@ Partial Public Class frmMain
         Dim reply As String = ""
         Dim val As Integer
         Read_RegN(_id, 33, val, reply)
-        dispHistry(reply)
+        dispHistory(reply)
         nudCaliReg33A.Value = val
     End Sub
 
@@ -269,7 +269,7 @@ Partial Public Class frmMain
         Else
             _modelInfo.FSFlow = flowFS
             ' Decimal places shrink as full scale grows. For example, 150 gives 2 and 5 gives 4.
-            ' The result is 0 only when no comparison holds (NaN). This value indexes zeroBand in
+            ' The result is 0 only when no comparison holds (NaN). This value indexes setptStep in
             ' Set_UnitID, so it must stay within 0 to 6.
             If 1000.0 <= flowFS Then
                 reg74_2 = 1
@@ -332,11 +332,11 @@ Partial Public Class frmMain
     ''' tables are indexed with 0.
     ''' </summary>
     Private Sub Get_UnitLabel(ByRef _modelInfo As clsUnit, Optional ByVal _id As String = "A")
-        Dim reg74_1, reg74_2, reg45_1, reg45_2, reg43_1 As Integer
+        Dim reg74_1, reg74_2, reg45_1, reg45_2, reg38_1 As Integer
         Dim unitPress As Integer, unitTemp As Integer, unitVolume As Integer, unitMass As Integer
         Dim unitFSFlow As Double
 
-        Read_RegN(_id, 38, reg43_1)
+        Read_RegN(_id, 38, reg38_1)
         Read_Reg45(_id, reg74_1, reg74_2, reg45_1, reg45_2)
 
         ' Firmware 6 and up report per-unit labels. Codes 1 to 254 are used directly, while 0 or
@@ -346,10 +346,10 @@ Partial Public Class frmMain
             If 0 < unitPress AndAlso unitPress < &HFF Then
                 Read_UnitLabel(_id, UNITLABEL_PRESSURE, reg45_1, unitFSFlow)
                 ' The suffix from register 38 is appended to the pressure label in both branches.
-                _modelInfo.LabelPress = CStr(mHTUnitsPress(unitPress) & mHTLabelPressOfs(reg43_1))
+                _modelInfo.LabelPress = CStr(mHTUnitsPress(unitPress) & mHTLabelPressOfs(reg38_1))
                 _modelInfo.UFSPress = unitFSFlow
             Else
-                _modelInfo.LabelPress = CStr(mHTLabelPress(reg45_1) & mHTLabelPressOfs(reg43_1))
+                _modelInfo.LabelPress = CStr(mHTLabelPress(reg45_1) & mHTLabelPressOfs(reg38_1))
             End If
             Read_UnitLabel(_id, UNITLABEL_TEMPERATURE, unitTemp, unitFSFlow)
             If 0 < unitTemp AndAlso unitTemp < &HFF Then
@@ -373,7 +373,7 @@ Partial Public Class frmMain
                 _modelInfo.LabelMass = CStr(mHTLabelMass(reg74_1))
             End If
         Else
-            _modelInfo.LabelPress = CStr(mHTLabelPress(reg45_1) & mHTLabelPressOfs(reg43_1))
+            _modelInfo.LabelPress = CStr(mHTLabelPress(reg45_1) & mHTLabelPressOfs(reg38_1))
             _modelInfo.LabelTemp = CStr(mHTLabelTemp(reg45_2))
             _modelInfo.LabelVolume = CStr(mHTLabelVolume(reg74_2))
             _modelInfo.LabelMass = CStr(mHTLabelMass(reg74_1))

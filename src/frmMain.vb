@@ -231,7 +231,7 @@ Partial Public Class frmMain
     Private mSize_hscGraph As Structure_Size
     Private mPosi_btnPortOpen As Structure_Position
     Private mPosi_btnRequestStart As Structure_Position
-    Private mPosi_btnResetAlarm As Structure_Position
+    Private mPosi_btnResetMonitor As Structure_Position
     Private mPosi_btnSetptAuto1Start As Structure_Position
     Private mPosi_chkMonitorMode As Structure_Position
     Private mPosi_chkGraphClear As Structure_Position
@@ -261,18 +261,18 @@ Partial Public Class frmMain
     Private mPosi_lblAxisFlow As Structure_Position
     Private mPosi_chkScrollBar As Structure_Position
     Private mPosi_grpDiag As Structure_Position                         'Ver2.3.3
-    Private mPosi_lblUnit1 As Structure_Position                        'Ver2.3.2G
-    Private mPosi_lblUnit2 As Structure_Position                        'Ver2.3.2G
-    Private mPosi_lblUnit3 As Structure_Position                        'Ver2.3.2G
+    Private mPosi_lblGraMassUnit As Structure_Position                        'Ver2.3.2G
+    Private mPosi_lblGraPressUnit As Structure_Position                        'Ver2.3.2G
+    Private mPosi_lblGraTempUnit As Structure_Position                        'Ver2.3.2G
     Private mPosi_lblDataCnt As Structure_Position                      'Ver2.3.2G
     Private mPosi_lblDataCntLabel As Structure_Position                 'Ver2.3.2G
-    Private mPosi_lblSelectGas As Structure_Position                    'Ver2.3.2Z
+    Private mPosi_lblGraGas As Structure_Position                    'Ver2.3.2Z
     Private mPosi_nudAxisTime As Structure_Position
     Private mPosi_lblAxisTime As Structure_Position
     Private mPosi_lblAxisTime2 As Structure_Position
     Private mPosi_lblUserReceived As Structure_Position                 'Ver2.3.2G
     Private mPosi_txtCaliCommand As Structure_Position
-    Private mPosi_btnCaliCommand As Structure_Position
+    Private mPosi_btnCaliSend As Structure_Position
     Private mPosi_lblCaliReceived As Structure_Position
     Private mPosi_cmbDiagUnit As Structure_Position                     'Ver2.3.2I
     Private mPosi_btnDiagRead As Structure_Position                     'Ver2.3.2I
@@ -281,7 +281,7 @@ Partial Public Class frmMain
     Private mPosi_nudDiagReg As Structure_Position                      'Ver2.3.2K
     Private mPosi_txtDiagCmd As Structure_Position                      'Ver2.3.2L
     Private mPosi_btnDiagWrite As Structure_Position                    'Ver2.3.2L
-    Private mPosi_lblDiagReceived As Structure_Position                 'Ver2.3.2K
+    Private mPosi_txtDiagReceived As Structure_Position                 'Ver2.3.2K
     Private mPosi_dtpLogStart As Structure_Position                     'Ver2.3.3
     Private mPosi_dtpLogTerm As Structure_Position                      'Ver2.3.3
     Private mPosi_lblLogTerm As Structure_Position                      'Ver2.3.3

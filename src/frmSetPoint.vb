@@ -17,7 +17,7 @@ Public Class frmSetPoint
     Private Sub frmSetPoint_Load(ByVal sender As System.Object, _
         ByVal e As System.EventArgs) Handles Me.Load
         ' 小数点位置毎の変化率を指定するテーブル
-        Dim mDecPointTable() As Double = {1.0, 0.1, 0.01, 0.001, 0.0001, 0.00001, 0.000001}
+        Dim decPointTable() As Double = {1.0, 0.1, 0.01, 0.001, 0.0001, 0.00001, 0.000001}
         ' 小数点位置 DecimalPlacesの設定用
         Dim n As Integer
 
@@ -29,7 +29,7 @@ Public Class frmSetPoint
         If n Then n = mSetpt.Length - n
         nudSetptValue.DecimalPlaces = n
         ' The table covers only 0 to 6 decimal places.
-        nudSetptValue.Increment = mDecPointTable(n)
+        nudSetptValue.Increment = decPointTable(n)
         ' The box starts at the current setpoint, so Write without a new value leaves it as it is.
         nudSetptValue.Value = CDec(mSetpt)
 
