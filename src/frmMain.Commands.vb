@@ -115,7 +115,7 @@ Partial Public Class frmMain
     End Sub
     Private Sub btnUserSetptAuto1Start_Click_Sub()
         ' The repeat counter starts at 1 for the first pass.
-        txtUserSetptAutoRepeat1Count.Text = CStr(1)
+        txtUserSetptAutoRepeat1Count.Text = "1"
         mAutoSetptIndex = 0
         mAutoSetptStart = UserSetptAuto_CheckSetpt()
         UserSetptAutoStart(mAutoSetptStart)
@@ -128,7 +128,7 @@ Partial Public Class frmMain
             ' The zero setpoint is queued only when a unit is selected. The highlight and the
             ' running state are reset either way.
             mCmdRequest(REQRS_USER_SETPT).id = CType(cmbUserUnitID1.SelectedItem, String)
-            mCmdRequest(REQRS_USER_SETPT).val = CStr(0)
+            mCmdRequest(REQRS_USER_SETPT).val = "0"
         End If
 
         '   Change Control No Color
@@ -220,7 +220,7 @@ Partial Public Class frmMain
     '--------------------------------------------------------------------------
     Private Sub UserSetptAuto()
         Dim _TimeNow As Date = Date.Now
-        Dim _setpt As String = CStr(0)
+        Dim _setpt As String = "0"
         Dim _setptIndex As Integer = mAutoSetptIndex
         Dim _setptStart As Boolean = mAutoSetptStart
         ' The counter text is always written with CStr by this form, so CInt can parse it.
@@ -240,7 +240,7 @@ Partial Public Class frmMain
                         '   Exist Setpt
                         If nudUserSetptAutoRepeat1.Value = 1 OrElse nudUserSetptAutoRepeat1.Value <= _autoCount Then
                             '   stop
-                            _setpt = CStr(0)
+                            _setpt = "0"
                             _setptStart = False
                         Else
                             '   next Auto
@@ -313,7 +313,7 @@ Partial Public Class frmMain
         ' helpers leave it False.
         Dim _result As Boolean = False
         Dim _errmsg As String = ""
-        Dim _unitInfo As New clsUnit
+        Dim _unitInfo As clsUnit
 
         ' Returns before the slot is cleared, so with the port closed the request stays queued for
         ' the next run.

@@ -10,16 +10,15 @@ Partial Public Class frmMain
     Private Function DisplayData(_recv As String, _unitId As String, _type As String) As Integer
         Dim iIdx As Integer
         Dim dblTot As Double = 0.0
-        Dim dblDispRangeMax() As Double = {1, 0.1, 0.01, 0.001, 0.0001, 0.00001, 0.000001}
 
         Select Case _type
             Case "M", "MC", "MCR", "MB"
-                iIdx = CInt(DisplayDataM(_recv, _unitId, dblTot))
+                iIdx = DisplayDataM(_recv, _unitId, dblTot)
             Case "L", "LC", "LCR", "LB"
-                iIdx = CInt(DisplayDataL(_recv, _unitId, dblTot))
+                iIdx = DisplayDataL(_recv, _unitId, dblTot)
             ' Model types not listed above are parsed in the mass format.
             Case Else
-                iIdx = CInt(DisplayDataM(_recv, _unitId, dblTot))
+                iIdx = DisplayDataM(_recv, _unitId, dblTot)
         End Select
 
         ' Labels are updated only when a row was filled, so a reply for another unit leaves them
@@ -30,8 +29,7 @@ Partial Public Class frmMain
                 lblUserVolume1.Text = CStr(dgvMonitor1("ColumnDisp2", iIdx).Value)
                 lblUserPress1.Text = CStr(dgvMonitor1("ColumnDisp3", iIdx).Value)
                 lblUserTemp1.Text = CStr(dgvMonitor1("ColumnDisp4", iIdx).Value)
-                Dim tmp As String = CStr(dgvMonitor1("ColumnSetpt", iIdx).Value)
-                lblUserSetpt1.Text = tmp
+                lblUserSetpt1.Text = CStr(dgvMonitor1("ColumnSetpt", iIdx).Value)
                 lblUserTotal1.Text = CStr(dblTot)
                 lblGas1.Text = CStr(dgvMonitor1("ColumnGas", iIdx).Value)
             End If
@@ -40,8 +38,7 @@ Partial Public Class frmMain
                 lblUserVolume2.Text = CStr(dgvMonitor1("ColumnDisp2", iIdx).Value)
                 lblUserPress2.Text = CStr(dgvMonitor1("ColumnDisp3", iIdx).Value)
                 lblUserTemp2.Text = CStr(dgvMonitor1("ColumnDisp4", iIdx).Value)
-                Dim tmp As String = CStr(dgvMonitor1("ColumnSetpt", iIdx).Value)
-                lblUserSetpt2.Text = tmp
+                lblUserSetpt2.Text = CStr(dgvMonitor1("ColumnSetpt", iIdx).Value)
                 lblUserTotal2.Text = CStr(dblTot)
                 lblGas2.Text = CStr(dgvMonitor1("ColumnGas", iIdx).Value)
             End If
@@ -50,8 +47,7 @@ Partial Public Class frmMain
                 lblUserVolume3.Text = CStr(dgvMonitor1("ColumnDisp2", iIdx).Value)
                 lblUserPress3.Text = CStr(dgvMonitor1("ColumnDisp3", iIdx).Value)
                 lblUserTemp3.Text = CStr(dgvMonitor1("ColumnDisp4", iIdx).Value)
-                Dim tmp As String = CStr(dgvMonitor1("ColumnSetpt", iIdx).Value)
-                lblUserSetpt3.Text = tmp
+                lblUserSetpt3.Text = CStr(dgvMonitor1("ColumnSetpt", iIdx).Value)
                 lblUserTotal3.Text = CStr(dblTot)
                 lblGas3.Text = CStr(dgvMonitor1("ColumnGas", iIdx).Value)
             End If
@@ -84,7 +80,7 @@ Partial Public Class frmMain
         Return iIdx
     End Function
 
-    Private Function DisplayDataM(_recv As String, _unitId As String, Optional ByRef _total As Double = 0.0) As Double
+    Private Function DisplayDataM(_recv As String, _unitId As String, Optional ByRef _total As Double = 0.0) As Integer
         Dim strRecv As String
         Dim strDiv() As String
         Dim iIdx As Integer = -1
@@ -155,7 +151,7 @@ Partial Public Class frmMain
         Return strVal
     End Function
 
-    Private Function DisplayDataL(_recv As String, _unitId As String, Optional ByRef _total As Double = 0.0) As Double
+    Private Function DisplayDataL(_recv As String, _unitId As String, Optional ByRef _total As Double = 0.0) As Integer
         Dim strRecv As String
         Dim strDiv() As String
         Dim iIdx As Integer = -1
@@ -210,7 +206,6 @@ Partial Public Class frmMain
     Private Function WriteLog(_index As Integer, Optional ByVal _cycle As Integer = 0, Optional ByVal _retry As Integer = 0, Optional ByVal _recv As String = "") As String
         Dim ret As Boolean
         Dim strData As String = ""
-        Dim strErr As String = ""
 
         If DEBUG_LOG = 0 Then
             strData = CStr(dgvMonitor1("ColumnDisp1", _index).Value & "," & dgvMonitor1("ColumnDisp2", _index).Value & "," & _
@@ -235,13 +230,12 @@ Partial Public Class frmMain
     Private Sub WriteLogAll()
         Dim idx As Integer = 0
         Dim iId As Integer
-        Dim strErr As String = ""
 
         ' Called without cycle, retry or reply, so DEBUG_LOG 1 logs both as 0 and any other mode
         ' passes an empty string.
         While idx < mLogDevicesA.Length
             iId = CInt(mHTIndexID(mLogDevicesA(idx)))
-            strErr = WriteLog(iId)
+            WriteLog(iId)
             idx += 1
         End While
     End Sub
@@ -413,21 +407,21 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub SetGraphArea(_index As Integer)
-        Dim _img As Image
+        Dim img As Image
         ' Each device has its own mGraphic, and the up/down handlers only update the selected one,
         ' so every scale is copied in when the selection changes.
         With mGraphic(_index)
-            .ScaleFlow1H = CDbl((nudFlowMH.Value))
-            .ScaleFlow1L = CDbl((nudFlowML.Value))
-            .ScalePressH = CDbl((nudPresH.Value))
-            .ScalePressL = CDbl((nudPresL.Value))
-            .ScaleTempH = CDbl((nudTempH.Value))
-            .ScaleTempL = CDbl((nudTempL.Value))
+            .ScaleFlow1H = CDbl(nudFlowMH.Value)
+            .ScaleFlow1L = CDbl(nudFlowML.Value)
+            .ScalePressH = CDbl(nudPresH.Value)
+            .ScalePressL = CDbl(nudPresL.Value)
+            .ScaleTempH = CDbl(nudTempH.Value)
+            .ScaleTempL = CDbl(nudTempL.Value)
             .yAxisStep = CInt(nudAxisFlow.Value)
             .xAxisStep = CInt(nudAxisTime.Value)
-            _img = .DrawGraph(CInt((nudPenWidth.Value)), pDrawXOffset, hscGraph.Value, -1)
-            DrawGraphicToCanvas(_img)
-            _img.Dispose()
+            img = .DrawGraph(CInt(nudPenWidth.Value), pDrawXOffset, hscGraph.Value, -1)
+            DrawGraphicToCanvas(img)
+            img.Dispose()
         End With
         lblGraGas.Text = CStr(dgvMonitor1("ColumnGas", _index).Value)
     End Sub

@@ -555,7 +555,7 @@ Partial Public Class frmMain
 	''' </summary>
 	Private Function EnabledComboBox_GasCategory(ByRef _cmb_unit As ComboBox, ByRef _cmb_category As ComboBox) As String
 		Dim unitName As String = ""
-		Dim unit_param As New clsUnit()
+		Dim unit_param As clsUnit
 		If (_cmb_unit.SelectedIndex <> -1) Then
 			unitName = CType(_cmb_unit.SelectedItem, String)
 			unit_param = CType(mHTUnitInfo(unitName), clsUnit)
@@ -581,13 +581,13 @@ Partial Public Class frmMain
 		Select Case CType(sender, ComboBox).Tag
 			Case 1
 				'選択したガスカテゴリーのガス種を反映
-				InitComboBox_GasCategory(CInt(cmbUserCategory1.SelectedIndex), cmbUserGasSelect1)
+				InitComboBox_GasCategory(cmbUserCategory1.SelectedIndex, cmbUserGasSelect1)
 			Case 2
 				'選択したガスカテゴリーのガス種を反映
-				InitComboBox_GasCategory(CInt(cmbUserCategory2.SelectedIndex), cmbUserGasSelect2)
+				InitComboBox_GasCategory(cmbUserCategory2.SelectedIndex, cmbUserGasSelect2)
 			Case 3
 				'選択したガスカテゴリーのガス種を反映
-				InitComboBox_GasCategory(CInt(cmbUserCategory3.SelectedIndex), cmbUserGasSelect3)
+				InitComboBox_GasCategory(cmbUserCategory3.SelectedIndex, cmbUserGasSelect3)
 		End Select
 	End Sub
 
@@ -766,17 +766,17 @@ Partial Public Class frmMain
 				End If
 				' This uses slot 3, the same slot as the setpoint write, so a forced close queues
 				' the value "0" and replaces any setpoint write that is still pending.
-				cmdClose = CStr(0)
+				cmdClose = "0"
 			Case 2
 				If (cmbUserUnitID2.SelectedIndex <> -1) Then
 					unitName = CType(cmbUserUnitID2.SelectedItem, String)
 				End If
-				cmdClose = CStr(0)
+				cmdClose = "0"
 			Case 3
 				If (cmbUserUnitID3.SelectedIndex <> -1) Then
 					unitName = CType(cmbUserUnitID3.SelectedItem, String)
 				End If
-				cmdClose = CStr(0)
+				cmdClose = "0"
 		End Select
 		mCmdRequest(REQRS_USER_SETPT).id = unitName
 		mCmdRequest(REQRS_USER_SETPT).val = cmdClose

@@ -218,15 +218,12 @@ Partial Public Class frmMain
     Private Sub frmMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         '' Disable PC-VC tab
-        Dim DISABLE_PCVC_TAB As Boolean = True
         ' Removes the fifth page, and the pages after it shift down by one index. This throws
         ' ArgumentOutOfRangeException if the designer holds fewer than five pages.
         tabMain.TabPages.RemoveAt(TABPAGE_ADMIN)
 
 
         ' Disabling diagnostic tab
-        Dim blnShowDiagnosticTab As Boolean = False
-
         lblDiagReg.Visible = True
         nudDiagReg.Visible = True
         txtDiagCmd.Visible = True
@@ -656,17 +653,17 @@ Partial Public Class frmMain
         mHTFSTable(&H8000) = 16000.0   '' Max
         ' Each line reads the entry set just above it, so these lines must stay in this order.
         ' This one gives 8000.
-        mHTFSTable(&H4000) = CDbl(mHTFSTable(&H8000) / 2)
-        mHTFSTable(&H2000) = CDbl(mHTFSTable(&H4000) / 2) ' 4000
-        mHTFSTable(&H1000) = CDbl(mHTFSTable(&H2000) / 2) ' 2000
-        mHTFSTable(&H800) = CDbl(mHTFSTable(&H1000) / 2)
-        mHTFSTable(&H400) = CDbl(mHTFSTable(&H800) / 2)
-        mHTFSTable(&H200) = CDbl(mHTFSTable(&H400) / 2)
-        mHTFSTable(&H100) = CDbl(mHTFSTable(&H200) / 2)
-        mHTFSTable(&H80) = CDbl(mHTFSTable(&H100) / 2)
-        mHTFSTable(&H40) = CDbl(mHTFSTable(&H80) / 2)
-        mHTFSTable(&H20) = CDbl(mHTFSTable(&H40) / 2)
-        mHTFSTable(&H10) = CDbl(mHTFSTable(&H20) / 2)
+        mHTFSTable(&H4000) = mHTFSTable(&H8000) / 2
+        mHTFSTable(&H2000) = mHTFSTable(&H4000) / 2 ' 4000
+        mHTFSTable(&H1000) = mHTFSTable(&H2000) / 2 ' 2000
+        mHTFSTable(&H800) = mHTFSTable(&H1000) / 2
+        mHTFSTable(&H400) = mHTFSTable(&H800) / 2
+        mHTFSTable(&H200) = mHTFSTable(&H400) / 2
+        mHTFSTable(&H100) = mHTFSTable(&H200) / 2
+        mHTFSTable(&H80) = mHTFSTable(&H100) / 2
+        mHTFSTable(&H40) = mHTFSTable(&H80) / 2
+        mHTFSTable(&H20) = mHTFSTable(&H40) / 2
+        mHTFSTable(&H10) = mHTFSTable(&H20) / 2
         ' These store Integer 0 rather than Double. A reader that unboxes straight to Double fails
         ' on these keys while the others work; CDbl handles both.
         mHTFSTable(&H8) = 0

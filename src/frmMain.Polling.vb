@@ -23,7 +23,6 @@ Partial Public Class frmMain
     Private Sub SetLogTerm(Optional ByVal _passMin As Integer = 0)
         Dim strValueLogTerm As String           '表示文字列
         Dim intLogMethod As Integer
-        Dim dtToday As Date
 
         ' Any method other than 1 shows elapsed against total minutes, e.g. "12 / 60分". Method 1
         ' shows the daily window cut to hours and minutes, e.g. "08:30:00" and "17:00:00" give
@@ -32,7 +31,6 @@ Partial Public Class frmMain
         If clsDataLog.LOGMETHOD_PERIOD <> intLogMethod Then
             strValueLogTerm = CStr(_passMin) & " / " & mDataLog(0).LogMinutes.ToString() & "分"
         Else
-            dtToday = Date.Now
             Dim arrFrom() As String
             arrFrom = mDataLog(0).LogStartTime.ToString().Split(":"c)
             Dim arrTo() As String
@@ -168,7 +166,6 @@ Partial Public Class frmMain
 
         blnResult = False
         deviceIndexa = 0
-        UnitInfo = New clsUnit
 
         Erase mLogDevicesA
         ' Sized for every row plus one, then trimmed to the number of checked rows. With none
@@ -474,16 +471,12 @@ Partial Public Class frmMain
         Dim blnTopDraw As Boolean
         Dim blnTopRegister As Boolean
 
-        Dim msgDebug As String
-        Dim uiDebug As Boolean          '処理の実施／非実施
-
         currentTime = Date.Now
         nextRequestTime = currentTime
         blnTopDraw = False
         blnTopRegister = False
-        uiDebug = False
         Dim strId As String
-        Dim UnitInfo As New clsUnit
+        Dim UnitInfo As clsUnit
         Dim blnLogTerm As Boolean = False   ' whether the last check found the run inside its window
         ' Moves the cursor to the next device. Wrapping back to 0 marks one full round over the
         ' device list. Only then may the graph and register views redraw.
@@ -527,8 +520,6 @@ Partial Public Class frmMain
             End If
 
             If nextRequestTime <= Date.Now Then
-
-                msgDebug = currentTime.ToLongTimeString() & "." & currentTime.Millisecond.ToString("00#")
 
                 ' 発火タイミングを算出し、コントロールへ表示
                 currentTime = currentTime.AddMilliseconds(mSerialPort.RequestCycle)
@@ -676,22 +667,16 @@ Partial Public Class frmMain
 
     Private Function Get_Data(ByVal _index As Integer, ByVal _type As String) As Boolean
         Dim blnResult As Boolean
-        Dim strAllDisplay As String
-        Dim intKeyNo As Integer
         Dim strKeyId As String
         Dim intTryTimes As Integer
 
         blnResult = False
         intTryTimes = 0
 
-        strAllDisplay = ""
-
-        intKeyNo = _index
-        strKeyId = mNameID(intKeyNo)
+        strKeyId = mNameID(_index)
 
         '通信結果を求める
         Dim sw As Stopwatch = New Stopwatch
-        sw.Reset()
 
 
         If _index < 0 Then
@@ -732,9 +717,9 @@ Partial Public Class frmMain
                             WriteGraphRecord(intIndexID)
 
                             If DEBUG_LOG = 0 Then
-                                strAllDisplay = WriteLog(intIndexID, 0, 0, "")
+                                WriteLog(intIndexID, 0, 0, "")
                             Else
-                                strAllDisplay = WriteLog(intIndexID, sw.ElapsedMilliseconds + 1, intTryTimes, strData)
+                                WriteLog(intIndexID, sw.ElapsedMilliseconds + 1, intTryTimes, strData)
                             End If
 
 
@@ -783,10 +768,8 @@ Partial Public Class frmMain
         Dim blnResult As Boolean
         Dim intGasNo As Integer
         Dim dblZeroBand As Double
-        Dim strAllDisplay As String
 
         blnResult = False
-        strAllDisplay = ""
         ': 結果が有効：＊事前にチェックしておくこと
 
         Select Case _type

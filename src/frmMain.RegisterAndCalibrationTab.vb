@@ -282,7 +282,6 @@ Partial Public Class frmMain
         Dim _RETRY As Integer
         Dim _txtReceived As String = ""
         Dim _regVal As String = ""
-        Dim _val As Integer
 
         If Not IsPortOpen() Then Exit Sub
 
@@ -312,12 +311,9 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub btnDiagSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDiagSave.Click
-        Dim _ret As Boolean = False
         Dim _saveFolder As String = ""
         Dim _fnameWithoutExt As String
         Dim _fname As String
-        Dim _MAX_REG As Integer = MAX_REGISTER
-        Dim _MAX As Integer = MAXROW_DGV_DIAG
 
         If cmbDiagUnit.SelectedIndex = -1 Then Exit Sub
         If mDataLog(0).CheckPath() Then
@@ -331,24 +327,24 @@ Partial Public Class frmMain
             Using _SW As New IO.StreamWriter(_fname, True, mEncoding)
                 Dim i, _offset As Integer
                 Dim _line As String
-                For i = 0 To _MAX_REG - 1
+                For i = 0 To MAX_REGISTER - 1
                     Select Case i
-                        ' Register index i is written from column block i \ _MAX, at row i minus
+                        ' Register index i is written from column block i \ MAXROW_DGV_DIAG, at row i minus
                         ' that block's offset.
-                        Case Is < _MAX
+                        Case Is < MAXROW_DGV_DIAG
                             _offset = 0
                             _line = dgvDiag("ColumnRegA", i - _offset).Value & "," & dgvDiag("ColumnValA", i - _offset).Value
                             _SW.WriteLine(_line)
-                        Case Is < (_MAX * 2)
-                            _offset = _MAX
+                        Case Is < (MAXROW_DGV_DIAG * 2)
+                            _offset = MAXROW_DGV_DIAG
                             _line = dgvDiag("ColumnRegB", i - _offset).Value & "," & dgvDiag("ColumnValB", i - _offset).Value
                             _SW.WriteLine(_line)
-                        Case Is < (_MAX * 3)
-                            _offset = _MAX * 2
+                        Case Is < (MAXROW_DGV_DIAG * 3)
+                            _offset = MAXROW_DGV_DIAG * 2
                             _line = dgvDiag("ColumnRegC", i - _offset).Value & "," & dgvDiag("ColumnValC", i - _offset).Value
                             _SW.WriteLine(_line)
                         Case Else
-                            _offset = _MAX * 3
+                            _offset = MAXROW_DGV_DIAG * 3
                             _line = dgvDiag("ColumnRegD", i - _offset).Value & "," & dgvDiag("ColumnValD", i - _offset).Value
                             _SW.WriteLine(_line)
                     End Select
@@ -361,16 +357,14 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub SetDgvDiag(ByVal _reg As Integer, ByVal _val As String, ByVal _max_reg As Integer, Optional ByVal _state As String = "R")
-        Dim _lreg As Integer = _reg
         Dim _offset As Integer
-        Dim _Literal_reg As String = _val
-        Dim i, _mReg, _Max As Integer
+        Dim _Max As Integer
         Dim _strCol1, _strCol2 As String
 
         ' CInt rounds, so a _max_reg that is not a multiple of 4 gives a rounded block size.
         _Max = CInt(_max_reg / 4)
         Try
-            Select Case _lreg
+            Select Case _reg
                 Case Is <= _Max
                     _strCol1 = "ColumnRegA"
                     _strCol2 = "ColumnValA"
@@ -392,8 +386,8 @@ Partial Public Class frmMain
             ' goes to B, C and D. Example: with _Max 64, register 70 lands in column B, row 5.
             ' Register 0 or an out-of-range register raises an error that the Catch hides, and the
             ' grid is left unchanged.
-            dgvDiag(_strCol1, _lreg - _offset - 1).Value = _lreg
-            dgvDiag(_strCol2, _lreg - _offset - 1).Value = _Literal_reg
+            dgvDiag(_strCol1, _reg - _offset - 1).Value = _reg
+            dgvDiag(_strCol2, _reg - _offset - 1).Value = _val
 
             ' A write marks its cell red and remembers that cell, so the next write or read can
             ' restore its colour.
@@ -403,11 +397,11 @@ Partial Public Class frmMain
                     dgvDiag(mDgvDiagColumnVal, mDgvDiagRow).Style.ForeColor = Color.Blue
                 End If
                 'カレントセルの背景色を変える
-                dgvDiag(_strCol1, _lreg - _offset - 1).Style.ForeColor = Color.Red
-                dgvDiag(_strCol2, _lreg - _offset - 1).Style.ForeColor = Color.Red
+                dgvDiag(_strCol1, _reg - _offset - 1).Style.ForeColor = Color.Red
+                dgvDiag(_strCol2, _reg - _offset - 1).Style.ForeColor = Color.Red
                 mDgvDiagColumnReg = _strCol1
                 mDgvDiagColumnVal = _strCol2
-                mDgvDiagRow = _lreg - _offset - 1
+                mDgvDiagRow = _reg - _offset - 1
             End If
         Catch ex As Exception
 
@@ -486,22 +480,22 @@ Partial Public Class frmMain
 
     Private Sub btnCaliFlow00A_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCaliFlow00A.Click
         mCmdRequest(REQRS_CALI_SETPT).id = "A"
-        mCmdRequest(REQRS_CALI_SETPT).val = CStr(0)
+        mCmdRequest(REQRS_CALI_SETPT).val = "0"
     End Sub
 
     Private Sub btnCaliFlow25A_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCaliFlow25A.Click
         mCmdRequest(REQRS_CALI_SETPT).id = "A"
-        mCmdRequest(REQRS_CALI_SETPT).val = CStr(16000)
+        mCmdRequest(REQRS_CALI_SETPT).val = "16000"
     End Sub
 
     Private Sub btnCaliFlow50A_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCaliFlow50A.Click
         mCmdRequest(REQRS_CALI_SETPT).id = "A"
-        mCmdRequest(REQRS_CALI_SETPT).val = CStr(32000)
+        mCmdRequest(REQRS_CALI_SETPT).val = "32000"
     End Sub
 
     Private Sub btnCaliFlow75A_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCaliFlow75A.Click
         mCmdRequest(REQRS_CALI_SETPT).id = "A"
-        mCmdRequest(REQRS_CALI_SETPT).val = CStr(48000)
+        mCmdRequest(REQRS_CALI_SETPT).val = "48000"
     End Sub
 
     Private Sub btnCaliFlowFSA_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCaliFlowFSA.Click
@@ -512,7 +506,7 @@ Partial Public Class frmMain
     Private Sub btnCaliFlowOVA_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCaliFlowOVA.Click
         mCmdRequest(REQRS_CALI_SETPT).id = "A"
         ' 65535 is the largest 16-bit value, above the 64000 full-scale count.
-        mCmdRequest(REQRS_CALI_SETPT).val = CStr(65535)
+        mCmdRequest(REQRS_CALI_SETPT).val = "65535"
     End Sub
 
     Private Sub btnCaliFlowNA_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCaliFlowNA.Click
@@ -573,17 +567,17 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub btnCalFlow25C_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCaliFlow25C.Click, btnCaliFlow12C.Click
         mCmdRequest(REQRS_CALI_SETPT).id = "C"
-        mCmdRequest(REQRS_CALI_SETPT).val = CStr(16000)
+        mCmdRequest(REQRS_CALI_SETPT).val = "16000"
     End Sub
 
     Private Sub btnCalFlow50C_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCaliFlow50C.Click
         mCmdRequest(REQRS_CALI_SETPT).id = "C"
-        mCmdRequest(REQRS_CALI_SETPT).val = CStr(32000)
+        mCmdRequest(REQRS_CALI_SETPT).val = "32000"
     End Sub
 
     Private Sub btnCalFlow75C_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCaliFlow75C.Click
         mCmdRequest(REQRS_CALI_SETPT).id = "C"
-        mCmdRequest(REQRS_CALI_SETPT).val = CStr(48000)
+        mCmdRequest(REQRS_CALI_SETPT).val = "48000"
     End Sub
 
     Private Sub btnCalFlowFSC_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCaliFlowFSC.Click
@@ -593,7 +587,7 @@ Partial Public Class frmMain
 
     Private Sub btnCalFlow00C_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCalFlow00C.Click
         mCmdRequest(REQRS_CALI_SETPT).id = "C"
-        mCmdRequest(REQRS_CALI_SETPT).val = CStr(0)
+        mCmdRequest(REQRS_CALI_SETPT).val = "0"
     End Sub
 
     Private Sub btnCalFlowNC_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCaliFlowNC.Click

@@ -177,7 +177,7 @@ Partial Public Class frmMain
             lblCaliFSC.Text = CStr(tempUnit.SetPoint)
             ' Device C starts from a zero setpoint.
             Write_SetPt(id, 0, tempUnit.SetPoint)
-            lblCaliSetptC.Text = CStr(0)
+            lblCaliSetptC.Text = "0"
             Get_UnitLabel(tempUnit, id)
             lblCaliPressUnitC.Text = tempUnit.LabelPress
             lblCaliTempUnitC.Text = tempUnit.LabelTemp

@@ -682,7 +682,7 @@ Partial Public Class frmMain
             ShowWarningMessage(ex, Me.Name, "CreateFile - " & _fileTitle)
         Finally
             If Not (stmData Is Nothing) Then
-                CType(stmData, IDisposable).Dispose()
+                stmData.Dispose()
             End If
         End Try
 
@@ -822,8 +822,6 @@ Partial Public Class frmMain
                                       ByVal e As System.EventArgs) Handles mnuLogSettings.Click
 
         ' データログ設定画面
-        Dim intDeviceIndex As Integer = CInt(CType(sender, ToolStripItem).Tag)
-
         '登録初期値をParamterとしてDialogに設定
         Using dialog_log_set As New frmLogSettings(mDataLog(0))
             ' Only logger 0 is edited here, and the rest take its values below.
