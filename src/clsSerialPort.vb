@@ -312,7 +312,7 @@ Public Class clsSerialPort
                 ' before closing.
                 mSerialPort.DiscardOutBuffer()
                 mSerialPort.DiscardInBuffer()
-                Dim strRes As String = ReadPending()
+                ReadPending()
                 mSerialPort.Close()
             End If
         Catch ex As Exception
@@ -336,7 +336,7 @@ Public Class clsSerialPort
                     ' the first reply.
                     mSerialPort.DiscardOutBuffer()
                     mSerialPort.DiscardInBuffer()
-                    Dim strRes As String = ReadPending()
+                    ReadPending()
                 Else
                     MsgBox("ポート" & mSerialPort.PortName & "のオープンに失敗しました。" _
                      , MsgBoxStyle.Exclamation, "ポートオープンエラー")
