@@ -223,7 +223,6 @@ Partial Public Class frmMain
         tabMain.TabPages.RemoveAt(TABPAGE_ADMIN)
 
 
-        ' Disabling diagnostic tab
         lblDiagReg.Visible = True
         nudDiagReg.Visible = True
         txtDiagCmd.Visible = True
